@@ -20,8 +20,8 @@ Public Class Form17
         Button1.Text = "説明中"
         Button1.BackColor = Color.Yellow
 
-        gra1()
         hyoukyo()
+        gra1()
         Dim a, b As Integer
         ' Implicit conversion: "+40" becomes 40, while empty or non-numeric text throws here.
         a = TextBox1.Text

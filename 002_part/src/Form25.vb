@@ -154,7 +154,7 @@ Public Class Form25
             Label32.Text = yakubunsi1 * yakubunsi
             If yakubunbo1 * yakubunbo = 1 Then
                 Label34.Text = "="
-                Label35.Text = yakubunbo1 * yakubunbo
+                Label35.Text = yakubunsi1 * yakubunsi
             End If
         End If
         'アニメーション1

@@ -1,0 +1,3 @@
+Public Class Form101
+    Inherits Form
+End Class

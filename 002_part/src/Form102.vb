@@ -1,0 +1,3 @@
+Public Class Form102
+    Inherits Form
+End Class

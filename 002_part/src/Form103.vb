@@ -1,0 +1,3 @@
+Public Class Form103
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Form104
+    Inherits Form
+End Class

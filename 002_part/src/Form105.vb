@@ -1,0 +1,3 @@
+Public Class Form105
+    Inherits Form
+End Class

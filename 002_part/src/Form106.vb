@@ -1,0 +1,3 @@
+Public Class Form106
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Form107
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Form111
+    Inherits Form
+End Class

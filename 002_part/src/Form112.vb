@@ -1,0 +1,3 @@
+Public Class Form112
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Form113
+    Inherits Form
+End Class

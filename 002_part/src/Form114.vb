@@ -1,0 +1,3 @@
+Public Class Form114
+    Inherits Form
+End Class

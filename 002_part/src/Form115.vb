@@ -1,0 +1,3 @@
+Public Class Form115
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Form116
+    Inherits Form
+End Class

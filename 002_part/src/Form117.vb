@@ -1,0 +1,3 @@
+Public Class Form117
+    Inherits Form
+End Class

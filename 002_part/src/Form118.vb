@@ -1,0 +1,3 @@
+Public Class Form118
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Form19
+    Inherits Form
+End Class

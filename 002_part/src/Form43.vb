@@ -1,0 +1,3 @@
+Public Class Form43
+    Inherits Form
+End Class

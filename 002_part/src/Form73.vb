@@ -1,0 +1,3 @@
+Public Class Form73
+    Inherits Form
+End Class

@@ -1,0 +1,18 @@
+Imports ラベル配列
+
+Public Class PrimeBoardTests
+    <Fact>
+    Public Sub SieveFindsThe25PrimesUpTo100()
+        Ui.Run(Sub()
+                   Dim f = ラベル配列.My.MyProject.Forms.Form1
+                   f.Show()
+                   f.TextBox4.Text = "0"
+                   f.Button2.PerformClick()
+                   Assert.Equal("2,3,5,7,11,13,17,19,23,29,31,37,41,43,47,53,59,61,67,71,73,79,83,89,97", f.TextBox2.Text)
+                   Assert.Equal("25", f.Label3.Text)
+                   Dim red = Enumerable.Range(1, 100).Where(Function(i) f.testlabel(i).BackColor = Color.Red).Select(Function(i) i.ToString())
+                   Assert.Equal(f.TextBox2.Text, String.Join(",", red))
+                   f.Close()
+               End Sub)
+    End Sub
+End Class
