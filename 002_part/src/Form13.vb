@@ -1,3 +1,28 @@
+''' <summary>
+''' 解き方: the steps to the answer of the problem now on the drill, in Label1. The drill closes
+''' this window at each new problem, so Load always reads the current one. The other drills'
+''' 解き方 windows inherit this one and give their own Steps.
+''' </summary>
 Public Class Form13
-    Inherits Form
+    Private Sub Form13_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Label1.Text = Steps()
+    End Sub
+
+    Protected Overridable Function Steps() As String
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Greatest common factor of two whole numbers, signs ignored.
+    ''' </summary>
+    Protected Shared Function Gcd(a As Integer, b As Integer) As Integer
+        a = Math.Abs(a)
+        b = Math.Abs(b)
+        Do While b <> 0
+            Dim r As Integer = a Mod b
+            a = b
+            b = r
+        Loop
+        Return a
+    End Function
 End Class
