@@ -12,6 +12,22 @@ Public Class PrimeBoardTests
                    Assert.Equal("25", f.Label3.Text)
                    Dim red = Enumerable.Range(1, 100).Where(Function(i) f.testlabel(i).BackColor = Color.Red).Select(Function(i) i.ToString())
                    Assert.Equal(f.TextBox2.Text, String.Join(",", red))
+
+                   f.Button3.PerformClick()
+                   Assert.All(Enumerable.Range(1, 100), Sub(i) Assert.Equal(Color.White, f.testlabel(i).BackColor))
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MultiplesOf7TurnYellow()
+        Ui.Run(Sub()
+                   Dim f = ラベル配列.My.MyProject.Forms.Form1
+                   f.Show()
+                   f.TextBox3.Text = "7"
+                   f.Button4.PerformClick()
+                   Dim yellow = Enumerable.Range(1, 100).Where(Function(i) f.testlabel(i).BackColor = Color.Yellow)
+                   Assert.Equal(Enumerable.Range(1, 14).Select(Function(i) i * 7), yellow)
                    f.Close()
                End Sub)
     End Sub
