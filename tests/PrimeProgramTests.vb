@@ -5,12 +5,13 @@ Public Class PrimeProgramTests
     Public Sub BoardsSieveFind62And168And303Primes()
         Ui.Run(Sub()
                    Dim fs = ラベル配列.My.MyProject.Forms
-                   For Each b In {Tuple.Create(Of Form2, Integer)(fs.Form2, 62), Tuple.Create(Of Form2, Integer)(fs.Form3, 168), Tuple.Create(Of Form2, Integer)(fs.Form4, 303)}
-                       Dim f = b.Item1
+                   Dim boards As Form2() = {fs.Form2, fs.Form3, fs.Form4}
+                   For k = 0 To 2
+                       Dim f = boards(k)
                        f.Show()
                        f.TextBox4.Text = "0"
                        f.Button2.PerformClick()
-                       Assert.Equal(b.Item2.ToString(), f.Label3.Text)
+                       Assert.Equal({"62", "168", "303"}(k), f.Label3.Text)
                        Dim red = f.testlabel.Skip(1).Where(Function(t) t.BackColor = Color.Red).Select(Function(t) t.Text)
                        Assert.Equal(f.TextBox2.Text, String.Join(",", red))
                        f.Close()

@@ -35,7 +35,7 @@ Partial Class Form2
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(1130, 55)
+        Me.Button2.Location = New System.Drawing.Point(1070, 55)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 28)
         Me.Button2.TabIndex = 1
@@ -46,12 +46,12 @@ Partial Class Form2
         '
         Me.TextBox2.Location = New System.Drawing.Point(80, 10)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(1040, 19)
+        Me.TextBox2.Size = New System.Drawing.Size(980, 19)
         Me.TextBox2.TabIndex = 3
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(1130, 140)
+        Me.Button3.Location = New System.Drawing.Point(1070, 140)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 28)
         Me.Button3.TabIndex = 4
@@ -69,7 +69,7 @@ Partial Class Form2
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(1130, 185)
+        Me.Button4.Location = New System.Drawing.Point(1070, 185)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 28)
         Me.Button4.TabIndex = 6
@@ -78,7 +78,7 @@ Partial Class Form2
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(1155, 225)
+        Me.TextBox3.Location = New System.Drawing.Point(1095, 225)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(53, 19)
         Me.TextBox3.TabIndex = 7
@@ -87,7 +87,7 @@ Partial Class Form2
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(1177, 97)
+        Me.TextBox4.Location = New System.Drawing.Point(1117, 97)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(32, 19)
         Me.TextBox4.TabIndex = 32
@@ -96,7 +96,7 @@ Partial Class Form2
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(1130, 100)
+        Me.Label2.Location = New System.Drawing.Point(1070, 100)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(29, 12)
         Me.Label2.TabIndex = 31
@@ -113,9 +113,8 @@ Partial Class Form2
         '
         'Form2
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1240, 790)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(1180, 790)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.TextBox4)
         Me.Controls.Add(Me.Label2)

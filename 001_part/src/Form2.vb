@@ -23,14 +23,14 @@ Public Class Form2
             testlabel(i) = New Label '初期化
             testlabel(i).Name = i.ToString
             testlabel(i).Text = i.ToString
-            testlabel(i).Size = New Size(22, 18)
-            testlabel(i).Font = New Font("ＭＳ　ゴシック", 7)
+            testlabel(i).Size = New Size(21, 18)
+            testlabel(i).Font = New Font("ＭＳ　ゴシック", 6)
             testlabel(i).TextAlign = ContentAlignment.MiddleCenter
             testlabel(i).BackColor = Color.White
-            testlabel(i).Location = New Point(10 + ((i - 1) Mod 50) * 22, 60 + ((i - 1) \ 50) * 18) '1行に50個
+            testlabel(i).Location = New Point(10 + ((i - 1) Mod 50) * 21, 60 + ((i - 1) \ 50) * 18) '1行に50個
             Me.Controls.Add(testlabel(i))
         Next
-        Me.ClientSize = New Size(1240, Math.Max(260, 70 + ((count - 1) \ 50 + 1) * 18))
+        Me.ClientSize = New Size(1180, Math.Max(260, 70 + ((count - 1) \ 50 + 1) * 18))
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
