@@ -3,7 +3,7 @@ Public Class Form27
     ''' The bitmap is the same size as PictureBox1 and stays alive for the form, so each curve is
     ''' drawn on top of earlier ones until memori repaints the grid.
     ''' </summary>
-    Dim img As New Bitmap(420, 660)
+    Friend img As New Bitmap(420, 660)
     Dim g As Graphics = Graphics.FromImage(img)
     Dim fnt As New Font("ＭＳ　Ｐ明朝", 10)
     Dim mypen1 As New Pen(Color.Black, 1)
