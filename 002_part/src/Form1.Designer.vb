@@ -199,7 +199,7 @@ Partial Class Form1
         '
         Me.Button18.Location = New System.Drawing.Point(12, 295)
         Me.Button18.Name = "Button18"
-        Me.Button18.Size = New System.Drawing.Size(81, 21)
+        Me.Button18.Size = New System.Drawing.Size(81, 25)
         Me.Button18.TabIndex = 17
         Me.Button18.Text = "操作説明"
         Me.Button18.UseVisualStyleBackColor = True

@@ -1,3 +1,0 @@
-Public Class Form102
-    Inherits Form
-End Class

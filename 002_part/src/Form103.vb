@@ -1,3 +1,0 @@
-Public Class Form103
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form104
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form105
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form106
-    Inherits Form
-End Class

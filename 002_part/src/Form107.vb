@@ -1,3 +1,0 @@
-Public Class Form107
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form111
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form112
-    Inherits Form
-End Class

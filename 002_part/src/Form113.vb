@@ -1,3 +1,0 @@
-Public Class Form113
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form114
-    Inherits Form
-End Class

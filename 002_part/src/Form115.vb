@@ -1,3 +1,0 @@
-Public Class Form115
-    Inherits Form
-End Class

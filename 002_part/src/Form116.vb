@@ -1,3 +1,0 @@
-Public Class Form116
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form117
-    Inherits Form
-End Class

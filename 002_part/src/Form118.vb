@@ -1,3 +1,0 @@
-Public Class Form118
-    Inherits Form
-End Class

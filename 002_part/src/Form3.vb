@@ -1,3 +1,0 @@
-Public Class Form3
-    Inherits Form
-End Class

@@ -1,3 +1,0 @@
-Public Class Form4
-    Inherits Form
-End Class
