@@ -14,6 +14,7 @@ Public Class MenuTests
         Assert.False(preview.Bounds.IntersectsWith(乗法除法.My.MyProject.Forms.Form1.Bounds))
         Raise(button, "OnMouseLeave", EventArgs.Empty)
         Assert.False(preview.Visible)
+        preview.Close()
     End Sub
 
     <Fact>
@@ -63,8 +64,9 @@ Public Class MenuTests
                        m.Close()
                    End Sub)
             Threading.Thread.Sleep(1000)
-            Dim pgrep = Process.Start(New ProcessStartInfo("pgrep", "-f """ + Path.GetFullPath("data/素数.exe") + """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Process.GetProcessById(CInt(pgrep.StandardOutput.ReadToEnd().Trim())).Kill()
+            Dim exe = Path.GetFullPath("data/素数.exe")
+            Dim started = Directory.GetDirectories("/proc").Single(Function(d) File.Exists(d + "/cmdline") AndAlso File.ReadAllText(d + "/cmdline").Contains(exe))
+            Process.GetProcessById(CInt(Path.GetFileName(started))).Kill()
         Finally
             Environment.CurrentDirectory = dir
         End Try
