@@ -1,15 +1,6 @@
 Public Class Form28
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
-
     Dim img As New Bitmap(420, 660)
     Dim g As Graphics = Graphics.FromImage(img)
-
-    Private Sub Wait(ByVal waittime As Long)
-        Dim start As Long = timeGetTime()
-        Do While timeGetTime() - start < waittime
-            Application.DoEvents()
-        Loop
-    End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Label1 to Label5 name the curves for a = 1/4 to 4, Label6 to Label10 their negatives;

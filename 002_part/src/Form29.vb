@@ -1,15 +1,6 @@
 Public Class Form29
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
-
     Dim img As New Bitmap(420, 660)
     Dim g As Graphics = Graphics.FromImage(img)
-
-    Private Sub Wait(ByVal waittime As Long)
-        Dim start As Long = timeGetTime()
-        Do While timeGetTime() - start < waittime
-            Application.DoEvents()
-        Loop
-    End Sub
 
     ''' <summary>
     ''' Puts Form27's grid (its memori) on g, so Form28 and Form29 show the same grid as Form27.

@@ -1,5 +1,5 @@
 ''' <summary>
-''' What the lessons Form16 and Form19 share: Wait on timeGetTime and typing text into a label.
+''' What the lessons Form16, Form19, Form28 and Form29 share: Wait on timeGetTime and typing text into a label.
 ''' </summary>
 Public Class Lesson
     Inherits Form
