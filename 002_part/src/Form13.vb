@@ -9,7 +9,18 @@ Public Class Form13
     End Sub
 
     Protected Overridable Function Steps() As String
-        Return ""
+        If Form11.s = "" Then Return ""
+        Return Form11.s & vbLf & vbLf &
+            "1. 符号: " & Form11.fugof & " と " & Form11.fugob & " は " & Fugo(Form11.fugofa = Form11.fugoba) & vbLf &
+            "2. 絶対値: " & Form11.f1 & "×" & Form11.b1 & "=" & Math.Abs(Form11.kota1) & vbLf &
+            "3. 答え: " & Form11.s & Form11.kota1
+    End Function
+
+    ''' <summary>
+    ''' The sign rule of × and ÷: same signs give ＋, different signs give －.
+    ''' </summary>
+    Protected Shared Function Fugo(onaji As Boolean) As String
+        Return If(onaji, "同じ符号なので 答えは ＋", "ちがう符号なので 答えは －")
     End Function
 
     ''' <summary>

@@ -906,7 +906,7 @@ Public Class Form71
         Form64.Close()
     End Sub
 
-    Private Sub PictureBox3_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox3_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles PictureBox3.MouseDoubleClick
         MessageBox.Show("カーソルがTextBox内にあるとき" + vbLf + vbLf +
         "　分数と整数の切替えは，「/」でも切替えができます。" + vbLf + vbLf +
         "　分数の分子と分母の入力の切替えは，「＊」でも切替えができます。" + vbLf + vbLf +
