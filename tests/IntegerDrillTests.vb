@@ -143,7 +143,7 @@ Public Class IntegerDrillTests
                    Dim t = Forms.Form43.Label1.Text
                    Dim wararu = Math.Abs(f.ba1) * CInt(f.f1)
                    Assert.Contains(If(f.kota1 > 0, "答えは ＋", "答えは －"), t)
-                   Assert.Contains(f.f1 & "×□＝" & wararu & " の □ は " & wararu & "÷" & f.f1 & "＝" & Math.Abs(f.kota1), t)
+                   Assert.Contains(f.f1 & "×□=" & wararu & " の □ は " & wararu & "÷" & f.f1 & "=" & Math.Abs(f.kota1), t)
                    Assert.EndsWith("答え: " & f.s & f.kota1, t)
                    f.Close()
                End Sub)
@@ -168,7 +168,7 @@ Public Class IntegerDrillTests
                    Dim x = If(kind = 2 OrElse kind = 3, f.ba1, f.fa1)
                    Assert.Contains(String.Join("×", Enumerable.Repeat(x, f.sisu1)), t)
                    Assert.Contains(If(f.kotafu = 1, "答えは ＋", "答えは －"), t)
-                   Assert.EndsWith("＝" & f.TextBox1.Text & If(f.TextBox2.Text = "1", "", "/" & f.TextBox2.Text), t)
+                   Assert.EndsWith("=" & f.TextBox1.Text & If(f.TextBox2.Text = "1", "", "/" & f.TextBox2.Text), t)
                    f.Close()
                End Sub)
     End Sub

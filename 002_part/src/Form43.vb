@@ -11,8 +11,8 @@ Public Class Form43
         Return Form41.s & vbLf & vbLf &
             "1. 符号: わられる数 " & If(wararu > 0, "+", "-") & " と わる数 " & Form41.fugof & " は" & vbLf &
             "   " & Fugo(Math.Sign(wararu) = Form41.fugofa) & vbLf &
-            "2. 絶対値: わる数×商＝わられる数 なので" & vbLf &
-            "   " & Form41.f1 & "×□＝" & Math.Abs(wararu) & " の □ は " & Math.Abs(wararu) & "÷" & Form41.f1 & "＝" & Math.Abs(Form41.ba1) & vbLf &
+            "2. 絶対値: わる数×商=わられる数 なので" & vbLf &
+            "   " & Form41.f1 & "×□=" & Math.Abs(wararu) & " の □ は " & Math.Abs(wararu) & "÷" & Form41.f1 & "=" & Math.Abs(Form41.ba1) & vbLf &
             "3. 答え: " & Form41.s & Form41.kota1
     End Function
 End Class
