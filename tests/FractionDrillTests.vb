@@ -25,8 +25,8 @@ Public Class FractionDrillTests
 
     ''' <summary>
     ''' Right answers until one came as a whole number (整数 box, button) and one as a fraction (sign
-    ''' key, Enter); then an empty answer, a wrong one that opens 解き方, and the record sheet hidden
-    ''' and shown. Drawing stays off the results screen by reusing the sheet from cell 1.
+    ''' key, Enter); then an empty answer and a wrong one that opens 解き方 (both by Enter), and the
+    ''' record sheet hidden and shown. Drawing stays off the results screen by reusing cell 1 on.
     ''' </summary>
     Private Shared Sub Flow(d As Form, sheet As Form12, how As Func(Of Form))
         Dim o As Object = d, whole, frac As Boolean, n As Integer
@@ -51,12 +51,12 @@ Public Class FractionDrillTests
             If o.monsu > 75 Then o.monsu = 1
         Loop
         Click(d, "Button1")
-        Click(d, "Button2")
+        Key(d, "TextBox6", Keys.Enter)
         Assert.Equal("0", C(d, "Label13").Text)
         CType(C(d, "CheckBox1"), CheckBox).Checked = True
         C(d, "TextBox7").Text = o.kota1 + 1
         C(d, "TextBox6").Text = o.kota2
-        Click(d, "Button2")
+        Key(d, "TextBox6", Keys.Enter)
         Assert.Equal("1", C(d, "Label13").Text)
         Assert.Equal((n * 100 / (n + 1)).ToString, C(d, "Label10").Text)
         Assert.True(how().Visible)

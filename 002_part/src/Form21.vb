@@ -407,6 +407,7 @@ Public Class Form21
             If TextBox6.Text = "" Or TextBox7.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
             ' A fraction answer scores only if the sign choice, numerator and denominator all
@@ -435,6 +436,7 @@ Public Class Form21
             If TextBox5.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
             ' The typed text must equal the Single's ToString exactly. For example, -3/4 must be

@@ -394,6 +394,7 @@ Public Class Form31
             If TextBox6.Text = "" Or TextBox7.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
 
@@ -420,6 +421,7 @@ Public Class Form31
             If TextBox5.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
 
@@ -494,8 +496,8 @@ Public Class Form31
 
     Private Sub TextBox5_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox5.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' han lets Enter grade only once per problem. It is cleared before grading, so any
-            ' later Enter only moves focus to Button1.
+            ' han lets Enter grade only once per problem. It is cleared before grading and set
+            ' again by an empty answer, so any later Enter only moves focus to Button1.
             If han = False Then
                 Button1.Focus()
                 Exit Sub
