@@ -96,6 +96,7 @@ Public Class FractionDrillTests
                    Assert.StartsWith("問題　(" & d.fugof & d.f1 & "/" & d.f2 & ") × (" & d.fugob & d.b1 & "/" & d.b2 & ")", s)
                    Assert.Contains(If(d.fugof = d.fugob, "＋", "－"), s)
                    Assert.Contains("= " & If(d.kotafu < 0, "-", "") & d.f1 * d.b1 & "/" & d.f2 * d.b2, s)
+                   Assert.Contains("最大公約数は " & d.f1 * d.b1 \ d.kota1, s)
                    Assert.EndsWith("答え　" & Graded(d), s)
                    d.Close()
                End Sub)
@@ -112,10 +113,12 @@ Public Class FractionDrillTests
                    Assert.StartsWith("問題　(" & d.fugof & d.f1 & "/" & d.f2 & ") ÷ (" & d.fugob & d.b1 & "/" & d.b2 & ")", s)
                    Assert.Contains("× (" & d.fugob & d.b2 & "/" & d.b1 & ")", s)
                    Assert.Contains("= " & If(d.kotafu < 0, "-", "") & d.f1 * d.b2 & "/" & d.f2 * d.b1, s)
+                   Assert.Contains("最大公約数は " & d.f1 * d.b2 \ d.kota1, s)
                    Assert.EndsWith("答え　" & Graded(d), s)
                    d.Close()
                End Sub)
     End Sub
+
     ''' <summary>
     ''' One problem answered, then past the last record cell 問題 shows the results screen, whose 開始
     ''' fades in the score and asks whether to go on; the question is answered as given.
