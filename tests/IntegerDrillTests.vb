@@ -13,6 +13,10 @@ Public Class IntegerDrillTests
         Return Enumerable.Range(0, 110 * 30).Any(Function(i) b.GetPixel(x + i Mod 110, y + i \ 110).GetBrightness() < 0.5 AndAlso b.GetPixel(x + i Mod 110, y + i \ 110).A = 255)
     End Function
 
+    Private Shared Sub Enter(box As TextBox)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
     <Fact>
     Public Sub Form11GradesRightWrongAndEmpty()
         Ui.Run(Sub()
@@ -21,10 +25,10 @@ Public Class IntegerDrillTests
                    f.Button1.PerformClick()
                    Assert.Matches("^\([+-][1-9]\)×\([+-][1-9]\)=$", f.s)
                    f.TextBox5.Text = ""
-                   f.Button2.PerformClick()
+                   Enter(f.TextBox5)
                    Assert.Equal({"1", "0", "0"}, {f.Label6.Text, f.Label8.Text, f.Label2.Text})
                    f.TextBox5.Text = f.kota1.ToString()
-                   f.Button2.PerformClick()
+                   Enter(f.TextBox5)
                    Assert.Equal({"1", "0", "100"}, {f.Label8.Text, f.Label2.Text, f.Label10.Text})
                    Assert.True(Inked(Forms.Form12.PictureBox1.Image, 0, 0))
                    f.Button1.PerformClick()

@@ -271,6 +271,7 @@ Public Class Form11
         If (TextBox5.Text = "") Then
             Button1.Hide()
             Button2.Show()
+            han = True
         Else
             Dim kotae As Double
             ' TryParse accepts a leading sign, so "+12" and "-12" both match; a lone "-" fails and
@@ -307,8 +308,8 @@ Public Class Form11
 
     Private Sub TextBox5_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox5.KeyDown
         If e.KeyCode = Keys.Enter Then  'Enterボタンが押されたとき
-            ' han is set only when a new problem appears, so pressing Enter again cannot grade the
-            ' same answer twice.
+            ' han is set only when a new problem appears or an answer was empty, so pressing Enter
+            ' again cannot grade the same answer twice.
             If (han = False) Then
                 Button1.Focus()
                 Exit Sub

@@ -251,6 +251,7 @@ Public Class Form41
         If TextBox5.Text = "" Then
             Button1.Hide()
             Button2.Show()
+            han = True
         Else
             ' The typed text is compared with the Integer answer, so a leading "+" (as in "+4")
             ' still matches 4.

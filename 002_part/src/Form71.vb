@@ -638,6 +638,7 @@ Public Class Form71
             If TextBox6.Text = "" Or TextBox7.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
             ' Fraction mode needs the sign, numerator and denominator to equal the reduced answer,
@@ -664,6 +665,7 @@ Public Class Form71
             If TextBox5.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
             ' Integer mode marks by exact text match with the Single result. "+8" and "08" are
