@@ -65,8 +65,8 @@ Public Class FractionIntegerDrillTests
     Private Shared Sub CheckSteps(d As Object, s As String, n As Integer, m As Integer)
         Dim g = m \ d.kota2
         Assert.Contains(If(d.fugof = d.fugob, "答えは ＋", "答えは －"), s)
-        Assert.Contains("最大公約数 " & g & " ", s)
-        Assert.Contains(n & "/" & m & " = " & n \ g & "/" & m \ g, s)
+        Assert.Contains(n & "/" & m, s)
+        Assert.Contains(If(g = 1, "最大公約数は 1 ", "最大公約数 " & g & " でわる（約分）" & vbLf & "　" & n & "/" & m & " = " & n \ g & "/" & m \ g), s)
         Assert.EndsWith("答え　" & If(d.kotafu < 0, "-", "") & d.kota1 & If(d.kota2 = 1, "", "/" & d.kota2), s)
     End Sub
 

@@ -41,7 +41,7 @@ Public Class Form53
     ''' </summary>
     Friend Shared Function Yakubun(fu As Integer, n As Integer, m As Integer) As String
         Dim g = Gcd(n, m)
-        Return "分子と分母を最大公約数 " & g & " でわる（約分）" & vbLf & "　" & n & "/" & m & " = " & n \ g & "/" & m \ g & vbLf &
+        Return If(g = 1, "分子と分母の最大公約数は 1 なので，約分できない", "分子と分母を最大公約数 " & g & " でわる（約分）" & vbLf & "　" & n & "/" & m & " = " & n \ g & "/" & m \ g) & vbLf &
             "答え　" & If(fu < 0, "-", "") & n \ g & If(m = g, "", "/" & m \ g)
     End Function
 End Class
