@@ -47,14 +47,14 @@ Public Class FractionIntegerDrillTests
         t5.Text = (d.kotafu * d.kota1 / 2).ToString()
         b2.PerformClick()
         Assert.Equal("3", C(d, "Label8").Text)
-        ' empty is not graded; wrong opens 解き方 when the check box is ticked
+        ' empty is not graded; wrong opens 解き方 when the check box is ticked (both by Enter)
         C(d, "CheckBox1").Checked = True
         Draw(d, Function() True)
-        b2.PerformClick()
+        Key(t6, Keys.Return)
         Assert.True(b2.Visible)
         t6.Text = d.kota2
         t7.Text = d.kota1 + 1
-        b2.PerformClick()
+        Key(t6, Keys.Return)
         Assert.Equal("1", C(d, "Label13").Text)
         Assert.Equal(Color.Yellow.ToArgb, Cell(sheet, d.monsu - 1).ToArgb)
         Assert.True(howto().Visible)

@@ -846,6 +846,7 @@ Public Class Form51
             If (TextBox6.Text = "") Or (TextBox7.Text = "") Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
 
@@ -877,6 +878,7 @@ Public Class Form51
             If TextBox5.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
 

@@ -357,6 +357,7 @@ Public Class Form61
             If TextBox6.Text = "" Or TextBox7.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
             ' The sign, numerator and denominator must all match. A denominator of 1 counts as
@@ -382,6 +383,7 @@ Public Class Form61
             If TextBox5.Text = "" Then
                 Button1.Hide()
                 Button2.Show()
+                han = True
                 Exit Sub
             End If
             ' This is a text comparison with the decimal value, so a negative answer needs a
@@ -448,7 +450,8 @@ Public Class Form61
     End Sub
     Private Sub TextBox5_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox5.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' han is set to True only when a question is shown, so Enter marks a question once.
+            ' han is set to True only when a question is shown or an answer was empty, so Enter
+            ' marks a question once.
             ' After that, Enter moves focus to the next-question button.
             If han = False Then
                 Button1.Focus()
