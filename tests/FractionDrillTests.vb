@@ -96,7 +96,8 @@ Public Class FractionDrillTests
                    Assert.StartsWith("問題　(" & d.fugof & d.f1 & "/" & d.f2 & ") × (" & d.fugob & d.b1 & "/" & d.b2 & ")", s)
                    Assert.Contains(If(d.fugof = d.fugob, "＋", "－"), s)
                    Assert.Contains("= " & If(d.kotafu < 0, "-", "") & d.f1 * d.b1 & "/" & d.f2 * d.b2, s)
-                   Assert.Contains("最大公約数は " & d.f1 * d.b1 \ d.kota1, s)
+                   Dim g = d.f1 * d.b1 \ d.kota1
+                   Assert.Contains(If(g = 1, "最大公約数は 1 ", "最大公約数 " & g & " でわる"), s)
                    Assert.EndsWith("答え　" & Graded(d), s)
                    d.Close()
                End Sub)
@@ -113,7 +114,8 @@ Public Class FractionDrillTests
                    Assert.StartsWith("問題　(" & d.fugof & d.f1 & "/" & d.f2 & ") ÷ (" & d.fugob & d.b1 & "/" & d.b2 & ")", s)
                    Assert.Contains("× (" & d.fugob & d.b2 & "/" & d.b1 & ")", s)
                    Assert.Contains("= " & If(d.kotafu < 0, "-", "") & d.f1 * d.b2 & "/" & d.f2 * d.b1, s)
-                   Assert.Contains("最大公約数は " & d.f1 * d.b2 \ d.kota1, s)
+                   Dim g = d.f1 * d.b2 \ d.kota1
+                   Assert.Contains(If(g = 1, "最大公約数は 1 ", "最大公約数 " & g & " でわる"), s)
                    Assert.EndsWith("答え　" & Graded(d), s)
                    d.Close()
                End Sub)

@@ -24,6 +24,16 @@ Public Class Form13
     End Function
 
     ''' <summary>
+    ''' n/m reduced by their greatest common factor, and the answer with sign fu (a whole number
+    ''' when the denominator reduces to 1).
+    ''' </summary>
+    Protected Shared Function Yakubun(fu As Integer, n As Integer, m As Integer) As String
+        Dim g = Gcd(n, m)
+        Return If(g = 1, "分子と分母の最大公約数は 1 なので，約分できない", "分子と分母を最大公約数 " & g & " でわる（約分）" & vbLf & "　" & n & "/" & m & " = " & n \ g & "/" & m \ g) & vbLf &
+            "答え　" & If(fu < 0, "-", "") & n \ g & If(m = g, "", "/" & m \ g)
+    End Function
+
+    ''' <summary>
     ''' Greatest common factor of two whole numbers, signs ignored.
     ''' </summary>
     Protected Shared Function Gcd(a As Integer, b As Integer) As Integer

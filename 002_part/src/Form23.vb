@@ -17,17 +17,10 @@ Public Class Form23
     ''' </summary>
     Protected Function Kake(s1 As Integer, s2 As Integer, n1 As Integer, d1 As Integer, n2 As Integer, d2 As Integer) As String
         Dim fu As String = If(s1 = s2, "", "-")
-        Dim bunsi As Integer = n1 * n2
-        Dim bunbo As Integer = d1 * d2
-        Dim g As Integer = Gcd(bunsi, bunbo)
-        Dim kotae As String = fu & (bunsi \ g) & If(bunbo = g, "", "/" & (bunbo \ g))
-        Return "符号　" & If(s1 = s2, "同じ符号なので　＋", "ちがう符号なので　－") & vbLf &
+        Return "符号　" & Fugo(s1 = s2) & vbLf &
             "　　　分子どうし，分母どうしをかける" & vbLf &
             "　　　= " & fu & "(" & n1 & "×" & n2 & ")/(" & d1 & "×" & d2 & ")" & vbLf &
-            "　　　= " & fu & bunsi & "/" & bunbo & vbLf &
-            "約分　" & bunsi & " と " & bunbo & " の最大公約数は " & g &
-            If(g = 1, "，約分できない", "，" & g & " でわる") & vbLf &
-            If(bunbo = g, "　　　分母が 1 なので整数" & vbLf, "") &
-            "答え　" & kotae
+            "　　　= " & fu & n1 * n2 & "/" & d1 * d2 & vbLf &
+            Yakubun(s1 * s2, n1 * n2, d1 * d2)
     End Function
 End Class

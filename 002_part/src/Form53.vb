@@ -20,28 +20,11 @@ Public Class Form53
             s = "(" & d.fugof & d.f1 & ")" & d.fugo & "(" & d.fugob & d.b1 & "/" & d.b2 & ")="
         End If
         Dim n As String = If(d.toki < 2, c, a)
-        s = "問題　" & s & vbLf & Fugou(d.fugof, d.fugob) & vbLf & "整数は分母が1の分数にする" & vbLf & "　" & n & " = " & n & "/1" & vbLf
+        s = "問題　" & s & vbLf & "符号　" & d.fugof & " と " & d.fugob & " は" & Fugo(d.fugof = d.fugob) & vbLf & "整数は分母が1の分数にする" & vbLf & "　" & n & " = " & n & "/1" & vbLf
         If d.fugo = "÷" Then
             s = s & "わる数の逆数をかける" & vbLf & "　" & a & "/" & b & "÷" & c & "/" & e & " = " & a & "/" & b & "×" & e & "/" & c & vbLf
             Dim t = c : c = e : e = t
         End If
         Return s & "分子どうし，分母どうしをかける" & vbLf & "　" & a & "/" & b & "×" & c & "/" & e & " = (" & a & "×" & c & ")/(" & b & "×" & e & ") = " & a * c & "/" & b * e & vbLf & Yakubun(d.kotafu, a * c, b * e)
-    End Function
-
-    ''' <summary>
-    ''' The sign of a product or quotient: same signs ＋, different signs －.
-    ''' </summary>
-    Friend Shared Function Fugou(f As String, b As String) As String
-        Return "符号　" & f & " と " & b & If(f = b, " は同じ符号なので，答えは ＋", " はちがう符号なので，答えは －")
-    End Function
-
-    ''' <summary>
-    ''' n/m reduced by their greatest common factor, and the answer with sign fu (a whole number
-    ''' when the denominator reduces to 1).
-    ''' </summary>
-    Friend Shared Function Yakubun(fu As Integer, n As Integer, m As Integer) As String
-        Dim g = Gcd(n, m)
-        Return If(g = 1, "分子と分母の最大公約数は 1 なので，約分できない", "分子と分母を最大公約数 " & g & " でわる（約分）" & vbLf & "　" & n & "/" & m & " = " & n \ g & "/" & m \ g) & vbLf &
-            "答え　" & If(fu < 0, "-", "") & n \ g & If(m = g, "", "/" & m \ g)
     End Function
 End Class

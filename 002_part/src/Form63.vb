@@ -9,8 +9,8 @@ Public Class Form63
         ' fugof is set by the first problem; before it there are no steps.
         If Form61.fugof Is Nothing Then Return ""
         Dim d = Form61
-        Return "問題　(" & d.fugof & d.f1 & ")÷(" & d.fugob & d.b1 & ")=" & vbLf & Form53.Fugou(d.fugof, d.fugob) & vbLf &
+        Return "問題　(" & d.fugof & d.f1 & ")÷(" & d.fugob & d.b1 & ")=" & vbLf & "符号　" & d.fugof & " と " & d.fugob & " は" & Fugo(d.fugof = d.fugob) & vbLf &
             "わられる数を分子，わる数を分母にした分数にする" & vbLf & "　" & d.f1 & "÷" & d.b1 & " = " & d.f1 & "/" & d.b1 & vbLf &
-            Form53.Yakubun(d.kotafu, d.f1, d.b1)
+            Yakubun(d.kotafu, d.f1, d.b1)
     End Function
 End Class
