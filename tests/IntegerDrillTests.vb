@@ -181,72 +181,32 @@ Public Class IntegerDrillTests
     ''' Past the last record cell 問題 shows the results screen; its 開始 fades in the score and asks
     ''' whether to go on: はい gives a white sheet and monsu 1, いいえ closes the drill.
     ''' </summary>
-    <Fact>
-    Public Sub Form121StartsOverOrCloses()
+    <Theory>
+    <InlineData("Form11", "Form12", "Form121", 102)>
+    <InlineData("Form41", "Form42", "Form124", 102)>
+    <InlineData("Form71", "Form72", "Form127", 77)>
+    Public Sub ResultsScreenStartsOverOrCloses(drill As String, sheet As String, screen As String, last As Integer)
         Ui.Run(Sub()
-                   Dim f = Forms.Form11
+                   Dim form = Function(name As String) CType(Forms.GetType().GetProperty(name).GetValue(Forms), Form)
+                   Dim f = form(drill), next1 = CType(f.Controls("Button1"), Button)
                    f.Show()
-                   f.Button1.PerformClick()
-                   f.Button1.Show()
-                   f.monsu = 102
-                   f.Button1.PerformClick()
-                   Assert.True(Forms.Form121.Visible)
+                   next1.PerformClick()
+                   next1.Show()
+                   CObj(f).monsu = last
+                   next1.PerformClick()
+                   Dim results = form(screen), start = CType(results.Controls("Button1"), Button)
+                   Assert.True(results.Visible)
                    Dim asked = Ui.AnswerNextMessage(DialogResult.Yes)
-                   Forms.Form121.Button1.PerformClick()
+                   start.PerformClick()
                    Assert.Contains("はい", asked())
-                   Assert.Equal(1, f.monsu)
-                   Assert.False(Inked(Forms.Form12.PictureBox1.Image, 0, 0))
-                   Assert.Equal(Color.White.ToArgb(), CType(Forms.Form12.PictureBox1.Image, Bitmap).GetPixel(55, 15).ToArgb())
+                   Assert.Equal(1, CObj(f).monsu)
+                   Dim image = CType(form(sheet), 乗法除法.Form12).PictureBox1.Image
+                   Assert.False(Inked(image, 0, 0))
+                   Assert.Equal(Color.White.ToArgb(), CType(image, Bitmap).GetPixel(55, 15).ToArgb())
                    Ui.AnswerNextMessage(DialogResult.No)
-                   Forms.Form121.Button1.PerformClick()
+                   start.PerformClick()
                    Assert.True(f.IsDisposed)
-                   Forms.Form121.Close()
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub Form124StartsOverOrCloses()
-        Ui.Run(Sub()
-                   Dim f = Forms.Form41
-                   f.Show()
-                   f.Button1.PerformClick()
-                   f.Button1.Show()
-                   f.monsu = 102
-                   f.Button1.PerformClick()
-                   Assert.True(Forms.Form124.Visible)
-                   Dim asked = Ui.AnswerNextMessage(DialogResult.Yes)
-                   Forms.Form124.Button1.PerformClick()
-                   Assert.Contains("はい", asked())
-                   Assert.Equal(1, f.monsu)
-                   Assert.False(Inked(Forms.Form42.PictureBox1.Image, 0, 0))
-                   Assert.Equal(Color.White.ToArgb(), CType(Forms.Form42.PictureBox1.Image, Bitmap).GetPixel(55, 15).ToArgb())
-                   Ui.AnswerNextMessage(DialogResult.No)
-                   Forms.Form124.Button1.PerformClick()
-                   Assert.True(f.IsDisposed)
-                   Forms.Form124.Close()
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub Form127StartsOverOrCloses()
-        Ui.Run(Sub()
-                   Dim f = Forms.Form71
-                   f.Show()
-                   f.Button1.PerformClick()
-                   f.Button1.Show()
-                   f.monsu = 77
-                   f.Button1.PerformClick()
-                   Assert.True(Forms.Form127.Visible)
-                   Dim asked = Ui.AnswerNextMessage(DialogResult.Yes)
-                   Forms.Form127.Button1.PerformClick()
-                   Assert.Contains("はい", asked())
-                   Assert.Equal(1, f.monsu)
-                   Assert.False(Inked(Forms.Form72.PictureBox1.Image, 0, 0))
-                   Assert.Equal(Color.White.ToArgb(), CType(Forms.Form72.PictureBox1.Image, Bitmap).GetPixel(55, 15).ToArgb())
-                   Ui.AnswerNextMessage(DialogResult.No)
-                   Forms.Form127.Button1.PerformClick()
-                   Assert.True(f.IsDisposed)
-                   Forms.Form127.Close()
+                   results.Close()
                End Sub)
     End Sub
 End Class
