@@ -38,6 +38,7 @@ Public Class FractionDrillTests
                 Click(d, "Button5")
                 C(d, "TextBox5").Text = o.kotafu * o.kota1
                 Click(d, "Button2")
+                Key(d, "TextBox5", Keys.Enter)
                 whole = True
             Else
                 C(d, "TextBox7").Text = o.kota1

@@ -42,6 +42,7 @@ Public Class FractionIntegerDrillTests
         C(d, "Button5").PerformClick()
         t5.Text = d.kotafu * d.kota1
         b2.PerformClick()
+        Key(t5, Keys.Return)
         Draw(d, Function() d.kota2 = 2)
         Key(t6, Keys.Divide)
         t5.Text = (d.kotafu * d.kota1 / 2).ToString()

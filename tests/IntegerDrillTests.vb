@@ -35,6 +35,7 @@ Public Class IntegerDrillTests
                    f.CheckBox1.Checked = True
                    f.TextBox5.Text = "999"
                    f.Button2.PerformClick()
+                   Enter(f.TextBox5)
                    Assert.Equal({"1", "1", "50"}, {f.Label8.Text, f.Label2.Text, f.Label10.Text})
                    Assert.True(Forms.Form13.Visible)
                    Assert.True(Inked(Forms.Form12.PictureBox1.Image, 0, 25))
@@ -58,11 +59,12 @@ Public Class IntegerDrillTests
                    Assert.Equal({"1", "0", "0"}, {f.Label6.Text, f.Label8.Text, f.Label2.Text})
                    f.TextBox5.Text = f.kota1.ToString("+0;-0")
                    f.Button2.PerformClick()
+                   Enter(f.TextBox5)
                    Assert.Equal({"1", "0", "100"}, {f.Label8.Text, f.Label2.Text, f.Label10.Text})
                    Assert.True(Inked(Forms.Form42.PictureBox1.Image, 0, 0))
                    f.Button1.PerformClick()
                    f.CheckBox1.Checked = True
-                   f.TextBox5.Text = "999"
+                   f.TextBox5.Text = "-"
                    f.Button2.PerformClick()
                    Assert.Equal({"1", "1", "50"}, {f.Label8.Text, f.Label2.Text, f.Label10.Text})
                    Assert.True(Forms.Form43.Visible)
@@ -71,6 +73,12 @@ Public Class IntegerDrillTests
                    Assert.False(Forms.Form42.Visible)
                    f.Button3.PerformClick()
                    Assert.True(Forms.Form42.Visible)
+                   ' after 解き方 an answer is no longer graded by Enter
+                   f.Button1.PerformClick()
+                   f.Button6.PerformClick()
+                   f.TextBox5.Text = f.kota1.ToString()
+                   Enter(f.TextBox5)
+                   Assert.Equal({"1", "1"}, {f.Label8.Text, f.Label2.Text})
                    f.Close()
                End Sub)
     End Sub
@@ -96,6 +104,7 @@ Public Class IntegerDrillTests
                    Assert.Equal({"0", "0"}, {f.Label8.Text, f.Label13.Text})
                    f.TextBox5.Text = f.TextBox1.Text
                    f.Button2.PerformClick()
+                   Enter(f.TextBox5)
                    Draw71(Function(d) d.kota2 <> 1)
                    f.Button5.PerformClick()
                    If f.kotafu = -1 Then f.Button4.PerformClick()

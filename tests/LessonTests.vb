@@ -27,6 +27,11 @@ Public Class LessonTests
                    Dim dropped = Function(c As Char) CBool(process.Invoke(f.TextBox1, {Message.Create(f.TextBox1.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)}))
                    Assert.True(dropped("a"c))
                    Assert.False(dropped("-"c) Or dropped("7"c))
+                   f.TextBox1.Text = "-"
+                   Dim shown = Ui.AnswerNextMessage(DialogResult.OK)
+                   f.Button1.PerformClick()
+                   Assert.Equal("整数を入力して下さい", shown())
+                   Assert.Equal("開始", f.Button1.Text)
                    f.Close()
                End Sub)
     End Sub
@@ -36,6 +41,10 @@ Public Class LessonTests
         Ui.Run(Sub()
                    Dim f = 乗法除法.My.MyProject.Forms.Form18
                    f.Show()
+                   f.TextBox1.Text = ""
+                   Dim message = Ui.AnswerNextMessage(DialogResult.OK)
+                   f.Button1.PerformClick()
+                   Assert.Equal("整数を入力して下さい", message())
                    f.TextBox1.Text = "0"
                    f.Button1.PerformClick()
                    Assert.Equal("　　２数の絶対値の積", f.Label11.Text)
@@ -52,7 +61,7 @@ Public Class LessonTests
         Ui.Run(Sub()
                    Dim f = 乗法除法.My.MyProject.Forms.Form25
                    f.Show()
-                   f.TextBox1.Text = "0"
+                   f.TextBox1.Text = ""
                    f.TextBox2.Text = n1
                    f.TextBox3.Text = d1
                    f.TextBox4.Text = n2
@@ -77,10 +86,12 @@ Public Class LessonTests
                    Assert.Equal(Color.Black.ToArgb(), img.GetPixel(245, 270).ToArgb())
                    Assert.Equal(Color.White.ToArgb(), img.GetPixel(230, 270).ToArgb())
 
-                   f.TextBox1.Text = "-12"
-                   Dim message = Ui.AnswerNextMessage(DialogResult.OK)
-                   f.Button1.PerformClick()
-                   Assert.Equal("絶対値が0より大きく11以下の値にして下さい", message())
+                   For Each refused In {"-12", "."}
+                       f.TextBox1.Text = refused
+                       Dim message = Ui.AnswerNextMessage(DialogResult.OK)
+                       f.Button1.PerformClick()
+                       Assert.Equal("絶対値が0より大きく11以下の値にして下さい", message())
+                   Next
                    f.Close()
                End Sub)
     End Sub

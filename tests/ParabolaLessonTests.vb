@@ -21,11 +21,13 @@ Public Class ParabolaLessonTests
         Ui.Run(Sub()
                    Dim f = 乗法除法.My.MyProject.Forms.Form29
                    f.Show()
-                   f.TextBox1.Text = "12"
-                   Dim msg = Ui.AnswerNextMessage(DialogResult.OK)
-                   f.Button1.PerformClick()
-                   Assert.Equal("絶対値が0より大きく11以下の値にして下さい", msg())
-                   Assert.Equal("", f.Label5.Text)
+                   For Each refused In {"12", "."}
+                       f.TextBox1.Text = refused
+                       Dim msg = Ui.AnswerNextMessage(DialogResult.OK)
+                       f.Button1.PerformClick()
+                       Assert.Equal("絶対値が0より大きく11以下の値にして下さい", msg())
+                       Assert.Equal("", f.Label5.Text)
+                   Next
                    f.Close()
                End Sub)
     End Sub

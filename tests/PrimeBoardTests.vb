@@ -15,6 +15,9 @@ Public Class PrimeBoardTests
 
                    f.Button3.PerformClick()
                    Assert.All(Enumerable.Range(1, 100), Sub(i) Assert.Equal(Color.White, f.testlabel(i).BackColor))
+                   f.TextBox4.Text = ""
+                   f.Button2.PerformClick()
+                   Assert.Equal("25", f.Label3.Text)
                    f.Close()
                End Sub)
     End Sub
@@ -28,6 +31,11 @@ Public Class PrimeBoardTests
                    f.Button4.PerformClick()
                    Dim yellow = Enumerable.Range(1, 100).Where(Function(i) f.testlabel(i).BackColor = Color.Yellow)
                    Assert.Equal(Enumerable.Range(1, 14).Select(Function(i) i * 7), yellow)
+                   For Each none In {"", "0"}
+                       f.TextBox3.Text = none
+                       f.Button4.PerformClick()
+                       Assert.DoesNotContain(f.testlabel.Skip(1), Function(t) t.BackColor = Color.Yellow)
+                   Next
                    f.Close()
                End Sub)
     End Sub

@@ -9,7 +9,7 @@ Public Class PrimeProgramTests
                    For k = 0 To 2
                        Dim f = boards(k)
                        f.Show()
-                       f.TextBox4.Text = "0"
+                       f.TextBox4.Text = {"", "0", "0"}(k)
                        f.Button2.PerformClick()
                        Assert.Equal({"62", "168", "303"}(k), f.Label3.Text)
                        Dim red = f.testlabel.Skip(1).Where(Function(t) t.BackColor = Color.Red).Select(Function(t) t.Text)
@@ -28,6 +28,9 @@ Public Class PrimeProgramTests
                    f.Button4.PerformClick()
                    Dim yellow = f.testlabel.Skip(1).Where(Function(t) t.BackColor = Color.Yellow).Select(Function(t) CInt(t.Text))
                    Assert.Equal(Enumerable.Range(1, 42).Select(Function(k) 7 * k), yellow)
+                   f.TextBox3.Text = ""
+                   f.Button4.PerformClick()
+                   Assert.DoesNotContain(f.testlabel.Skip(1), Function(t) t.BackColor = Color.Yellow)
                    f.Close()
                End Sub)
     End Sub

@@ -1,6 +1,6 @@
 Public Class Form1
     '///////////////////////////////////
-    Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Declare Function timeGetTime Lib "winmm.dll" () As UInteger
     Private Sub Wait(ByVal waittime As Long) 'waittime ×0.001秒 停止　基本50で0.05秒間
         Dim StartTime As Long
         StartTime = timeGetTime()
@@ -80,8 +80,8 @@ Public Class Form1
                             n3 = 115
                     End Select
                     testlabel(testresult(no)).BackColor = Color.FromArgb(115 + n1, 115 + n2, 115 + n3)
-                    ' TextBox4 must hold a number; the delay is in milliseconds.
-                    Call Wait(TextBox4.Text)
+                    ' The delay is in milliseconds; an empty TextBox4 means no delay.
+                    Call Wait(Val(TextBox4.Text))
                 Else
                     testresultlater(nono) = testresult(no) '次のテストのための倍数を除いた数字のリストを作る
                     TextBox1.Text += "," + testresultlater(nono).ToString '代入
@@ -93,7 +93,7 @@ Public Class Form1
             Loop
 
             testlabel(0).BackColor = Control.DefaultBackColor
-            Call Wait(TextBox4.Text / 5)
+            Call Wait(Val(TextBox4.Text) / 5)
 
             ' nono is one past the survivor count, so the copy below also moves one stale slot to
             ' index nono+2. The inner loop stops before reading it, since it exits at no =
@@ -184,8 +184,9 @@ Public Class Form1
             testlabel(i).ForeColor = Color.Black
         Next
 
-        ' TextBox3 must hold a nonzero number, or Mod fails.
-        txn = TextBox3.Text
+        ' An empty TextBox3 or 0 has no multiples to mark.
+        txn = Val(TextBox3.Text)
+        If txn = 0 Then Exit Sub
         For i = 2 To 100
             If i Mod txn = 0 Then '余りがないこと
                 testlabel(i).BackColor = Color.Yellow

@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class Form2
     '///////////////////////////////////
-    Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Declare Function timeGetTime Lib "winmm.dll" () As UInteger
     Private Sub Wait(ByVal waittime As Long) 'waittime ×0.001秒 停止
         Dim StartTime As Long
         StartTime = timeGetTime()
@@ -54,7 +54,7 @@ Public Class Form2
                     If nokori(j) Then
                         nokori(j) = False
                         testlabel(j).BackColor = Color.Silver
-                        Call Wait(TextBox4.Text)
+                        Call Wait(Val(TextBox4.Text))
                     End If
                 Next
             End If
@@ -77,7 +77,8 @@ Public Class Form2
             testlabel(i).ForeColor = Color.Black
         Next
 
-        txn = TextBox3.Text
+        txn = Val(TextBox3.Text)
+        If txn = 0 Then Exit Sub
         For i = 2 To count
             If i Mod txn = 0 Then '余りがないこと
                 testlabel(i).BackColor = Color.Yellow

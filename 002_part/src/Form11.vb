@@ -13,6 +13,7 @@ Public Class Form11
     Public han, kaitohan, kaisetu As Boolean
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         kaisetu = True
+        han = False
         Button2.Hide()
         Button1.Show()
         Form13.Show()
@@ -52,6 +53,7 @@ Public Class Form11
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        han = False
         kurikaito()
     End Sub
 

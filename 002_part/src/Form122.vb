@@ -1,6 +1,6 @@
 Public Class Form122
 
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
 
     Public Sub New()
 

@@ -4,7 +4,7 @@ Imports System.Drawing.Imaging
 ''' Results screen. It fades in a picture, then draws the score and a remark over it.
 ''' </summary>
 Public Class Form124
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
     ''' <summary>
     ''' Blocks for waittime milliseconds but keeps pumping messages, so each fade frame gets
     ''' painted.

@@ -4,7 +4,7 @@ Imports System.Drawing.Imaging
 
 Public Class Form127
 
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
 
     Private Sub Wait(ByVal waittime As Long)
         Dim loopSt As Long

@@ -2,7 +2,7 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Drawing2D.Matrix
 
 Public Class Form17
-    Public Declare Function timeGetTime Lib "winmm.dll" Alias "timeGetTime" () As Int64
+    Public Declare Function timeGetTime Lib "winmm.dll" Alias "timeGetTime" () As UInteger
 
     'Timer 作成
     Private Sub Wait(ByVal waittime As Long)
@@ -17,13 +17,17 @@ Public Class Form17
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Not Integer.TryParse(TextBox1.Text, Nothing) Then
+            MessageBox.Show("整数を入力して下さい")
+            Exit Sub
+        End If
         Button1.Text = "説明中"
         Button1.BackColor = Color.Yellow
 
         hyoukyo()
         gra1()
         Dim a, b As Integer
-        ' Implicit conversion: "+40" becomes 40, while empty or non-numeric text throws here.
+        ' Implicit conversion: "+40" becomes 40; text that is not an integer was refused above.
         a = TextBox1.Text
         If a > 0 Then TextBox1.Text = "+" & a
         ' Zero falls into the Else branch, so a speed of 0 animates like a negative speed with

@@ -1,5 +1,5 @@
 Public Class Form18
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
 
     Public canvas As New Bitmap(500, 420)
     Public gg As Graphics = Graphics.FromImage(canvas)
@@ -16,6 +16,10 @@ Public Class Form18
         End While
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If Not Integer.TryParse(TextBox1.Text, Nothing) Then
+            MessageBox.Show("整数を入力して下さい")
+            Exit Sub
+        End If
         Dim ss As String
         Dim font As New Font("ＭＳ　Ｐゴシック", 18.0F)
         Dim i As Integer
@@ -28,7 +32,7 @@ Public Class Form18
         Call keisen()
         PictureBox1.Image = canvas
 
-        ' KeyPress admits only digits and Backspace, so the text is digits or empty. Every delay
+        ' Text that is not an integer, an empty box included, was refused above. Every delay
         ' scales with ti: at 3, a character types every 30 ms, a step pauses 300 ms and a fill
         ' pauses 900 ms.
         ti = TextBox1.Text

@@ -16,6 +16,7 @@ Public Class Form21
 
     Private Sub Button6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button6.Click
         Button1.Show()
+        han = False
         Button2.Hide()
         tokikata()
         ' When no problem has been drawn, the prompt image is still replaced, but the explanation
@@ -69,6 +70,7 @@ Public Class Form21
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+        han = False
         kurikaito()
     End Sub
 

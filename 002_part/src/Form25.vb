@@ -1,5 +1,5 @@
 Public Class Form25
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim p, kurai, syoubun, amari As Integer
@@ -20,14 +20,18 @@ Public Class Form25
         Dim p1 As New Pen(Color.Red, 2)
         Dim P2 As New Pen(Color.Black, 2)
         PictureBox1.Image = pic '表示
-        ' p is the delay setting; each step waits p × 100 ms, so 5 gives 500 ms. Empty text makes
-        ' CInt throw.
-        p = CInt(TextBox1.Text)
+        ' p is the delay setting; each step waits p × 100 ms, so 5 gives 500 ms. Val reads an
+        ' empty box as 0.
+        p = Val(TextBox1.Text)
         Label2.Text = "×"
-        bunsi1 = CInt(TextBox2.Text)
-        bunbo1 = CInt(TextBox3.Text)
-        bunsi = CInt(TextBox4.Text)
-        bunbo = CInt(TextBox5.Text)
+        bunsi1 = Val(TextBox2.Text)
+        bunbo1 = Val(TextBox3.Text)
+        bunsi = Val(TextBox4.Text)
+        bunbo = Val(TextBox5.Text)
+        If bunbo1 = 0 Or bunbo = 0 Then
+            MessageBox.Show("分母は1以上の整数にして下さい")
+            Exit Sub
+        End If
         kurai = 1
         amari = 1
         kurai = 1
@@ -159,7 +163,7 @@ Public Class Form25
         End If
         'アニメーション1
         '図形を描く〜1つめの四角〜
-        p = CInt(TextBox1.Text)
+        p = Val(TextBox1.Text)
         juni = 0
         tatedankaisuu = 0
         ' When the product is at most 1, the unit width is 600 pixels divided by the product
@@ -279,7 +283,7 @@ Public Class Form25
     ''' </summary>
     Private Sub hyouji(ss As String, lab As Label)
         Dim i, p As Integer
-        p = CInt(TextBox1.Text)
+        p = Val(TextBox1.Text)
         For i = 1 To ss.Length
             lab.Text = Microsoft.VisualBasic.Left(ss, i)
             Wait(p * 10)

@@ -24,7 +24,7 @@ Public Class Form27
         Dim a As Single
 
         ' Only an empty box (a = 1) and a lone "-" (a = -1) are handled here. Any other text goes
-        ' to Single.Parse.
+        ' to Single.TryParse, and text that is not a number gets the message below.
         If TextBox1.Text = "" Or TextBox1.Text = "-" Then
             If TextBox1.Text = "" Then
                 a = 1
@@ -32,8 +32,9 @@ Public Class Form27
             If TextBox1.Text = "-" Then
                 a = -1
             End If
-        Else
-            a = Single.Parse(TextBox1.Text)
+        ElseIf Not Single.TryParse(TextBox1.Text, a) Then
+            MessageBox.Show("絶対値が0より大きく11以下の値にして下さい")
+            Exit Sub
         End If
 
         If Math.Abs(a) > 11 Then
@@ -188,9 +189,9 @@ Public Class Form27
 
         Dim k As Integer = CType(TextBox3.Text, Integer)
 
-        ' "/" divides in floating point, so a zero denominator with a nonzero numerator gives
-        ' infinity and stops here.
-        If Math.Abs(i / k) > 8 Then
+        ' "/" divides in floating point, so a zero denominator gives infinity or, over a zero
+        ' numerator, NaN; both stop here.
+        If Math.Abs(i / k) > 8 Or k = 0 Then
             MessageBox.Show("分子/分母の絶対値が0より大きく8以下の値にして下さい")
             Exit Sub
         End If
@@ -270,10 +271,12 @@ Public Class Form27
         End If
         If e.KeyChar = "+" Then
             Label9.Text = ""
+            ta = False
             Exit Sub
         End If
         If e.KeyChar = "-" Then
             Label9.Text = "-"
+            ta = True
 
             Exit Sub
         End If
@@ -285,10 +288,12 @@ Public Class Form27
         End If
         If e.KeyChar = "+" Then
             Label9.Text = ""
+            ta = False
             Exit Sub
         End If
         If e.KeyChar = "-" Then
             Label9.Text = "-"
+            ta = True
             Exit Sub
         End If
     End Sub

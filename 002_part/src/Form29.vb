@@ -34,7 +34,7 @@ Public Class Form29
         ElseIf TextBox1.Text = "-" Then
             a = -1
         Else
-            a = Single.Parse(TextBox1.Text)
+            Single.TryParse(TextBox1.Text, a) ' text that is not a number leaves a = 0, refused below
         End If
 
         If Math.Abs(a) > 11 Or a = 0 Then

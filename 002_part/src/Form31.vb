@@ -15,6 +15,7 @@ Public Class Form31
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Button1.Show()
+        han = False
         Button2.Hide()
         Call tokikata()
         If PictureBox1.Image Is Nothing Then Exit Sub
@@ -67,6 +68,7 @@ Public Class Form31
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        han = False
         Call kurikaito()
     End Sub
 

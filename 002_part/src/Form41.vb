@@ -9,6 +9,7 @@ Public Class Form41
         kaisetu = True
         ' The check button is hidden so an answer cannot be scored after the explanation has been
         ' opened.
+        han = False
         Button2.Hide()
         Button1.Show()
         Form43.Show()
@@ -42,6 +43,7 @@ Public Class Form41
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        han = False
         kurikaito()
     End Sub
 
@@ -253,9 +255,10 @@ Public Class Form41
             Button2.Show()
             han = True
         Else
-            ' The typed text is compared with the Integer answer, so a leading "+" (as in "+4")
-            ' still matches 4.
-            If kota1 = TextBox5.Text Then
+            ' TryParse accepts a leading sign, so "+4" still matches 4; a lone "+" or "-" fails and
+            ' is marked wrong.
+            Dim kotae As Double
+            If Double.TryParse(TextBox5.Text, kotae) AndAlso kota1 = kotae Then
                 ' The filled band covers the area where the typed answer is drawn next, so the
                 ' colour marks the result.
                 graphicsForDeclaration.FillRectangle(Brushes.LightCyan, 310, 10, 365, 60)

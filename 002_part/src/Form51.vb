@@ -26,6 +26,7 @@ Public Class Form51
     ''' </summary>
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Button1.Show()
+        han = False
         Button2.Hide()
         tokikata()
         If PictureBox1.Image Is Nothing Then
@@ -78,6 +79,7 @@ Public Class Form51
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        han = False
         kurikaito()
     End Sub
 

@@ -30,6 +30,7 @@ Public Class Form61
     Public kotafugokai As Boolean '答えの符号を替えるため
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Button1.Show()
+        han = False
         Button2.Hide()
         Call tokikata()
         ' The explanation opens only after a question has been drawn. kaisetu then allows the next
@@ -88,6 +89,7 @@ Public Class Form61
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        han = False
         Call kurikaito()
     End Sub
 

@@ -603,12 +603,14 @@ Public Class Form71
 
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
 
+        han = False
         kurikaito()
 
     End Sub
 
     Private Sub Button6_Click_1(sender As Object, e As EventArgs) Handles Button6.Click
         Button1.Show()
+        han = False
         Button2.Hide()
         tokikata()
         If PictureBox1.Image Is Nothing Then

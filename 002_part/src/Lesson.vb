@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class Lesson
     Inherits Form
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
 
     ' The delay from the 遅延 box, in ms a character.
     Public ti As Integer
