@@ -136,6 +136,9 @@ Public Class Form11
         ' unsigned digits inside the brackets.
         Me.s = "(" & fugof & f1 & ")" & "×" & "(" & fugob & b1 & ")" & "="
         g1.DrawString(Me.s, Font1, Brushes.Black, 10, 15)
+        g1.Dispose()
+        Font1.Dispose()
+        canvas.Dispose()
 
         PictureBox1.Image = bitmap1
         ' Signs are applied only after the text is built; for (-3)×(+4), f1 becomes -3, ba1
@@ -179,10 +182,13 @@ Public Class Form11
         If Form12.PictureBox1.Image IsNot Nothing Then
             Dim canvas1 As New Bitmap(Form12.PictureBox1.Image)
             g.DrawImage(canvas1, 0, 0, Form12.PictureBox1.Width, Form12.PictureBox1.Height)
+            canvas1.Dispose()
         End If
         g.InterpolationMode =
         Drawing2D.InterpolationMode.HighQualityBicubic
         g.DrawImage(canvas, (monsux - 1) * 150, (monsuy - 1) * 25, 110, 30)
+        g.Dispose()
+        canvas.Dispose()
         Form12.PictureBox1.Image = canvasall
     End Sub
     Public Sub kaitomae()
@@ -251,10 +257,13 @@ Public Class Form11
         If Form12.PictureBox1.Image IsNot Nothing Then
             Dim canvas1 As New Bitmap(Form12.PictureBox1.Image)
             g.DrawImage(canvas1, 0, 0, Form12.PictureBox1.Width, Form12.PictureBox1.Height)
+            canvas1.Dispose()
         End If
         g.InterpolationMode =
         Drawing2D.InterpolationMode.HighQualityBicubic
         g.DrawImage(canvas, (monsux - 1) * 150, (monsuy - 1) * 25, 110, 30)
+        g.Dispose()
+        canvas.Dispose()
         Form12.PictureBox1.Image = canvasall
         monsu = monsu + 1
     End Sub
@@ -303,6 +312,9 @@ Public Class Form11
             kaitohan = True
             reportmondai()
         End If
+        g.Dispose()
+        p.Dispose()
+        Font1.Dispose()
 
 
     End Sub

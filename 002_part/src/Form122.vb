@@ -72,6 +72,8 @@ Public Class Form122
         gr.DrawString(MOJI2, moji, Brushes.Red, 20, 60)
         PictureBox1.Image = bmp
         gr.Dispose()
+        moji.Dispose()
+        ia.Dispose()
         Dim dr As DialogResult = MessageBox.Show("・続ける時は，「はい」を" & vbLf & "　ただし，記録は消去されます。" & vbLf & vbLf & "・終了するときは「いいえ」を" & vbLf & "　ただし，関係のフォームは全てクローズされます。", "", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
         ' Yes blanks Form22's picture to white and resets Form21.monsu to 1; No closes Form21.
         If dr = DialogResult.Yes Then
@@ -88,6 +90,8 @@ Public Class Form122
 
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Button1.Enabled = False
         jikou()
+        Button1.Enabled = True
     End Sub
 End Class

@@ -75,6 +75,8 @@ Public Class Form125
         gA.DrawString(comment, f3, System.Drawing.Brushes.Red, 20, 60)
         PictureBox1.Image = bmpA
         gA.Dispose()
+        f3.Dispose()
+        ia.Dispose()
         Dim myResult As DialogResult
         myResult = MessageBox.Show("・続ける時は，「はい」を" & Chr(10) & "　ただし，記録は消去されます。" + Chr(10) + Chr(10) +
             "・終了するときは「いいえ」を" & Chr(10) & "　ただし，関係のフォームは全てクローズされます。", "", MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk)
@@ -98,6 +100,8 @@ Public Class Form125
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Button1.Enabled = False
         jikou()
+        Button1.Enabled = True
     End Sub
 End Class

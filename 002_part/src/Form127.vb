@@ -104,6 +104,8 @@ Public Class Form127
 
         ' MAbmp is left undisposed because PictureBox1 still shows it.
         MAgr.Dispose()
+        wfont.Dispose()
+        ia.Dispose()
         Dim ret As DialogResult = MessageBox.Show(
                     "・続ける時は，「はい」を" & ControlChars.Lf &
             "　ただし，記録は消去されます。" & ControlChars.Lf & ControlChars.Lf &
@@ -134,6 +136,8 @@ Public Class Form127
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Button1.Enabled = False
         jikou()
+        Button1.Enabled = True
     End Sub
 End Class

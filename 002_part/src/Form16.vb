@@ -7,6 +7,7 @@ Public Class Form16
         End If
         Button1.Text = "説明中"
         Button1.BackColor = Color.Yellow
+        Button1.Enabled = False
         Label6.Text = ""
         Label7.Text = ""
         Label9.Text = ""
@@ -36,6 +37,7 @@ Public Class Form16
 
         Button1.Text = "説明終了"
         Button1.BackColor = Color.Red
+        Button1.Enabled = True
     End Sub
 
     ' Draws the east-west number line with 0 in the middle and the car h hours from now.

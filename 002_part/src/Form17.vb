@@ -23,6 +23,7 @@ Public Class Form17
         End If
         Button1.Text = "説明中"
         Button1.BackColor = Color.Yellow
+        Button1.Enabled = False
 
         hyoukyo()
         gra1()
@@ -136,6 +137,7 @@ Public Class Form17
 
         Button1.Text = "説明終了"
         Button1.BackColor = Color.Red
+        Button1.Enabled = True
 
     End Sub
 
@@ -219,6 +221,10 @@ Public Class Form17
             g.DrawLine(p2, 10, 10, 410, 410)
         End If
         PictureBox1.Image = imageBuilder
+        g.Dispose()
+        ft9.Dispose()
+        p2.Dispose()
+        p3.Dispose()
 
     End Sub
 

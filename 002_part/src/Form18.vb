@@ -26,9 +26,12 @@ Public Class Form18
 
         Button1.Text = "説明中"
         Button1.BackColor = Color.Yellow
+        Button1.Enabled = False
         Label13.Text = ""
         Label14.Text = ""
 
+        ' A run starts from the empty canvas again, without the last run's areas and text.
+        gg.Clear(Color.Transparent)
         Call keisen()
         PictureBox1.Image = canvas
 
@@ -261,6 +264,7 @@ Public Class Form18
 
         Button1.Text = "説明終了"
         Button1.BackColor = Color.Red
+        Button1.Enabled = True
 
     End Sub
     ''' <summary>
@@ -311,6 +315,10 @@ Public Class Form18
             ' v = 0..10 labels speeds +50 down to -50 in steps of 10.
             gg.DrawString(ss, font, Brushes.Black, 226, 40 * v - 4)
         Next v
+        gg.Dispose()
+        font.Dispose()
+        penB.Dispose()
+        penW.Dispose()
     End Sub
     ''' <summary>
     ''' Types ss into lab one character at a time. A string of n characters takes about n * ti * 10

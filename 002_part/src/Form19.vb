@@ -9,6 +9,7 @@ Public Class Form19
         End If
         Button1.Text = "説明中"
         Button1.BackColor = Color.Yellow
+        Button1.Enabled = False
         Label7.Text = ""
         Label8.Text = ""
 
@@ -34,6 +35,7 @@ Public Class Form19
 
         Button1.Text = "説明終了"
         Button1.BackColor = Color.Red
+        Button1.Enabled = True
     End Sub
 
     ' Draws the grid (60 px a second, 60 px a speed of a m/s), the axes and the line v = a×t.

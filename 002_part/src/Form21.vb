@@ -230,6 +230,10 @@ Public Class Form21
         End If
 
         PictureBox1.Image = bmp2
+        g2.Dispose()
+        Fonta.Dispose()
+        penb.Dispose()
+        bmp.Dispose()
         ' Signs are applied only after drawing, so the picture shows magnitudes and the sign
         ' glyphs separately.
         bunsi = bunsi * fugofa
@@ -365,8 +369,11 @@ Public Class Form21
             Dim canvas2 As New Bitmap(Form22.PictureBox1.Image)
             g.DrawImage(canvas2, 0, 0 _
                 , Form22.PictureBox1.Width, Form22.PictureBox1.Height)
+            canvas2.Dispose()
         End If
         g.DrawImage(canvas, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        g.Dispose()
+        canvas.Dispose()
         Form22.PictureBox1.Image = canvasall
     End Sub
 
@@ -385,8 +392,11 @@ Public Class Form21
             Dim canvas2 As New Bitmap(Form22.PictureBox1.Image)
             g.DrawImage(canvas2, 0, 0 _
                 , Form22.PictureBox1.Width, Form22.PictureBox1.Height)
+            canvas2.Dispose()
         End If
         g.DrawImage(canvas, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        g.Dispose()
+        canvas.Dispose()
         Form22.PictureBox1.Image = canvasall
         monsu += 1
     End Sub
@@ -502,6 +512,9 @@ Public Class Form21
 
         PictureBox1.Image = canvas
         PictureBox1.BringToFront()
+        g.Dispose()
+        pen1.Dispose()
+        Fonta.Dispose()
         ' This flag stops Button1 from adding to monsu again, because reportmondai below has
         ' already advanced it.
         kaitohan = True

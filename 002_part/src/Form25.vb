@@ -32,6 +32,7 @@ Public Class Form25
             MessageBox.Show("分母は1以上の整数にして下さい")
             Exit Sub
         End If
+        Button1.Enabled = False
         kurai = 1
         amari = 1
         kurai = 1
@@ -236,9 +237,13 @@ Public Class Form25
         Next
         PictureBox1.Image = pic
         g.Dispose()
+        font.Dispose()
+        p1.Dispose()
+        P2.Dispose()
         Label29.BackColor = Color.Black
         Label27.Text = bunbo1 * bunbo
         Label28.Text = bunsi1 * bunsi
+        Button1.Enabled = True
     End Sub
 
     ''' <summary>

@@ -72,6 +72,7 @@ Public Class Form27
         Dim mypen3 As New Pen(irob, 3)
         ' A tension of 0.5 smooths the curve between the 13 samples.
         g.DrawCurve(mypen3, pts, 0.5)
+        mypen3.Dispose()
 
         PictureBox1.Image = img
     End Sub
@@ -231,6 +232,7 @@ Public Class Form27
         Call irokime()
         Dim mypen3 As New Pen(irob, 3)
         g.DrawCurve(mypen3, pts, 0.5)
+        mypen3.Dispose()
 
         PictureBox1.Image = img
 

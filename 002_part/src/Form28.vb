@@ -8,6 +8,7 @@ Public Class Form28
         Dim a() As Single = {0.25, 0.5, 1, 2, 4, -0.25, -0.5, -1, -2, -4}
         Dim ra() As Label = {Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8, Label9, Label10}
 
+        Button1.Enabled = False
         Form29.memori(g)
         PictureBox1.Image = img
         Label13.Visible = False
@@ -16,12 +17,13 @@ Public Class Form28
         Next
 
         For i = 0 To 9
-            Wait(TextBox1.Text * 100)
+            Wait(Val(TextBox1.Text) * 100)
             g.DrawCurve(New Pen(ra(i).ForeColor, 3), Form29.ten(a(i)), 0.5)
             PictureBox1.Refresh()
             ra(i).Visible = True
         Next
         Label13.Visible = True
+        Button1.Enabled = True
     End Sub
 
     Private Sub Form28_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -42,6 +42,7 @@ Public Class Form29
             Exit Sub
         End If
 
+        Button1.Enabled = False
         memori(g)
         PictureBox1.Image = img
         Label5.Text = ""
@@ -52,11 +53,11 @@ Public Class Form29
             Label5.Text &= "x = " & x & " のとき y = " & a * x * x & vbCrLf
         Next
         For Each p In pts
-            Wait(TextBox2.Text * 100)
+            Wait(Val(TextBox2.Text) * 100)
             g.FillEllipse(Brushes.Red, p.X - 4, p.Y - 4, 8, 8)
             PictureBox1.Refresh()
         Next
-        Wait(TextBox2.Text * 100)
+        Wait(Val(TextBox2.Text) * 100)
         g.DrawCurve(New Pen(Color.Blue, 3), pts, 0.5)
         PictureBox1.Refresh()
 
@@ -66,6 +67,7 @@ Public Class Form29
         Else
             Label6.Text &= "a < 0 なので下に開いた形"
         End If
+        Button1.Enabled = True
     End Sub
 
     Private Sub Form29_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -219,6 +219,10 @@ Public Class Form31
         End If
 
         PictureBox1.Image = dbmp0
+        dg0.Dispose()
+        font0.Dispose()
+        aka0.Dispose()
+        sbmp0.Dispose()
 
         ' The signs go on the first numerator and on ba2, which becomes a numerator once inverted.
         ' Example: −3/4 ÷ +5/2 gives −6/20, reduced to −3/10, so kota1 = 3, kota2 = 10, kotafu =
@@ -351,8 +355,11 @@ Public Class Form31
         If Form32.PictureBox1.Image IsNot Nothing Then
             Dim sbmp8 As Bitmap = New Bitmap(Form32.PictureBox1.Image)
             g10.DrawImage(sbmp8, 0, 0, Form32.PictureBox1.Width, Form32.PictureBox1.Height)
+            sbmp8.Dispose()
         End If
         g10.DrawImage(sbmp10, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        g10.Dispose()
+        sbmp10.Dispose()
 
         Form32.PictureBox1.Image = canvasall
 
@@ -373,8 +380,11 @@ Public Class Form31
         If Form32.PictureBox1.Image IsNot Nothing Then
             Dim sbmp8 As Bitmap = New Bitmap(Form32.PictureBox1.Image)
             g10.DrawImage(sbmp8, 0, 0, Form32.PictureBox1.Width, Form32.PictureBox1.Height)
+            sbmp8.Dispose()
         End If
         g10.DrawImage(sbmp10, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        g10.Dispose()
+        sbmp10.Dispose()
 
         Form32.PictureBox1.Image = canvasall
 
@@ -490,6 +500,9 @@ Public Class Form31
 
         PictureBox1.Image = sbmp
         PictureBox1.BringToFront()
+        g.Dispose()
+        aka.Dispose()
+        font2.Dispose()
         kaitohan = True
         Call reportmondai()
 

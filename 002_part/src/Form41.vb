@@ -131,6 +131,9 @@ Public Class Form41
             ' The answer is kept in this textbox, which is hidden at load.
             TextBox1.Text=kota1
             graphicsx.DrawString(s, fnt, Brushes.Black, 10, 15)
+            graphicsx.Dispose()
+            fnt.Dispose()
+            bitmapx.Dispose()
 
             PictureBox1.Image = canvasx
 
@@ -166,9 +169,12 @@ Public Class Form41
         If Form42.PictureBox1.Image IsNot Nothing Then
             Dim graphicsOld As New Bitmap(Form42.PictureBox1.Image)
             canvasx.DrawImage(graphicsOld, 0, 0, Form42.PictureBox1.Width, Form42.PictureBox1.Height)
+            graphicsOld.Dispose()
         End If
         canvasx.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         canvasx.DrawImage(declarationbmp, (monsux-1)*150, (monsuy-1)*25, 110, 30)
+        canvasx.Dispose()
+        declarationbmp.Dispose()
         Form42.PictureBox1.Image = canvasall
     End Sub
     Sub kaitomae()
@@ -231,9 +237,12 @@ Public Class Form41
         If Form42.PictureBox1.Image IsNot Nothing Then
             Dim graphicsOld As New Bitmap(Form42.PictureBox1.Image)
             canvasx.DrawImage(graphicsOld, 0, 0, Form42.PictureBox1.Width, Form42.PictureBox1.Height)
+            graphicsOld.Dispose()
         End If
         canvasx.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         canvasx.DrawImage(declarationbmp, (monsux-1)*150, (monsuy-1)*25, 110, 30)
+        canvasx.Dispose()
+        declarationbmp.Dispose()
         Form42.PictureBox1.Image = canvasall
         ' monsu advances only after the answered image has overwritten the same log slot that
         ' monde filled when the problem was shown.
@@ -283,6 +292,9 @@ Public Class Form41
             kaitohan = True
             reportmondai()
         End If
+        graphicsForDeclaration.Dispose()
+        penWhite.Dispose()
+        fnt.Dispose()
     End Sub
 
     Private Sub TextBox5_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox5.KeyDown

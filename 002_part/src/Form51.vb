@@ -218,6 +218,9 @@ Public Class Form51
                         g3.DrawString(f2, f, Brushes.Black, 50 + 5, 60 + 5)
                     End If
                     PictureBox1.Image = bmp3
+                    g3.Dispose()
+                    p3.Dispose()
+                    bmp1.Dispose()
 
                     ' Signs are applied only after drawing, because the picture shows the signs
                     ' separately from the unsigned digits.
@@ -350,6 +353,9 @@ Public Class Form51
                         g31.DrawString(f2, f, Brushes.Black, 50 + 5, 60 + 5)
                     End If
                     PictureBox1.Image = bmp31
+                    g31.Dispose()
+                    p31.Dispose()
+                    bmp11.Dispose()
 
                     fa1 = fa1 * fugofa
                     ba1 = ba1
@@ -492,6 +498,9 @@ Public Class Form51
                     End If
 
                     PictureBox1.Image = bmp31
+                    g31.Dispose()
+                    p31.Dispose()
+                    bmp11.Dispose()
 
                     fa1 = fa1 * fugofa
                     ba1 = ba1
@@ -631,6 +640,9 @@ Public Class Form51
                     End If
 
                     PictureBox1.Image = bmp31
+                    g31.Dispose()
+                    p31.Dispose()
+                    bmp11.Dispose()
 
                     fa1 = fa1 * fugofa
                     ba1 = ba1 * fugoba
@@ -675,6 +687,7 @@ Public Class Form51
                     Button5.Text = "整数"
                     TextBox6.Focus()
             End Select
+            f.Dispose()
             kaitomae()
             monde()
             Me.BringToFront()
@@ -787,9 +800,12 @@ Public Class Form51
         Else
             Dim bmpall As New Bitmap(Form52.PictureBox1.Image)
             g.DrawImage(bmpall, 0, 0, Form52.PictureBox1.Width, Form52.PictureBox1.Height)
+            bmpall.Dispose()
         End If
 
         g.DrawImage(bmp, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)    '記録の時の書き方
+        g.Dispose()
+        bmp.Dispose()
 
         Form52.PictureBox1.Image = canvasall
 
@@ -818,9 +834,12 @@ Public Class Form51
         Else
             Dim bmpall As New Bitmap(Form52.PictureBox1.Image)
             g.DrawImage(bmpall, 0, 0, Form52.PictureBox1.Width, Form52.PictureBox1.Height)
+            bmpall.Dispose()
         End If
 
         g.DrawImage(bmp, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)    '記録の時の書き方
+        g.Dispose()
+        bmp.Dispose()
 
         Form52.PictureBox1.Image = canvasall
         ' The answered picture overwrites the same slot that monde filled with the bare problem,

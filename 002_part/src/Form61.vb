@@ -184,6 +184,8 @@ Public Class Form61
         g3.DrawString("=", fnt, Brushes.Black, 270, 40) 'イコールを描画
         'まず、約分
         PictureBox1.Image = hh3
+        g3.Dispose()
+        fnt.Dispose()
         yaku = 1
         ' The numerator is at most 10*9 = 90 and the denominator at most 10, so trying 1 to 100
         ' reaches every common divisor. yaku ends as the greatest one.
@@ -309,8 +311,11 @@ Public Class Form61
         Else
             Dim DDDDD As New Bitmap(Form62.PictureBox1.Image)
             h1.DrawImage(DDDDD, 0, 0, Form62.PictureBox1.Width, Form62.PictureBox1.Height)
+            DDDDD.Dispose()
         End If
         h1.DrawImage(d, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        h1.Dispose()
+        d.Dispose()
         Form62.PictureBox1.Image = canvasall
     End Sub
     Public Sub reportmondai()
@@ -333,8 +338,11 @@ Public Class Form61
         Else
             Dim DDDDD As New Bitmap(Form62.PictureBox1.Image)
             h1.DrawImage(DDDDD, 0, 0, Form62.PictureBox1.Width, Form62.PictureBox1.Height)
+            DDDDD.Dispose()
         End If
         h1.DrawImage(d, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        h1.Dispose()
+        d.Dispose()
         Form62.PictureBox1.Image = canvasall
         ' This is the only place a marked question advances the counter, so the next question gets
         ' a new cell. monde leaves the counter alone, so the marked image overwrites the unmarked
@@ -443,6 +451,9 @@ Public Class Form61
         End If
         PictureBox1.Image = DDDD
         PictureBox1.BringToFront()
+        g.Dispose()
+        p.Dispose()
+        fnt.Dispose()
         kaitohan = True
 
 

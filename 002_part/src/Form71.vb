@@ -571,9 +571,12 @@ Public Class Form71
         If Form72.PictureBox1.Image IsNot Nothing Then
             Dim canvasall2 As New System.Drawing.Bitmap(Form72.PictureBox1.Image)
             gg.DrawImage(canvasall2, 0, 0, Form72.PictureBox1.Width, Form72.PictureBox1.Height)
+            canvasall2.Dispose()
         End If
 
         gg.DrawImage(canvas, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        gg.Dispose()
+        canvas.Dispose()
 
         Form72.PictureBox1.Image = canvasall
     End Sub
@@ -593,8 +596,11 @@ Public Class Form71
         If Form72.PictureBox1.Image IsNot Nothing Then
             Dim canvasall2 As New System.Drawing.Bitmap(Form72.PictureBox1.Image)
             gg.DrawImage(canvasall2, 0, 0, Form72.PictureBox1.Width, Form72.PictureBox1.Height)
+            canvasall2.Dispose()
         End If
         gg.DrawImage(canvas, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
+        gg.Dispose()
+        canvas.Dispose()
         Form72.PictureBox1.Image = canvasall
         ' Unlike monde, this redraws the current slot with the marked image and then moves on to
         ' the next slot.
@@ -733,6 +739,9 @@ Public Class Form71
         End If
         PictureBox1.Image = canvas2
         PictureBox1.BringToFront()
+        gg2.Dispose()
+        myPen.Dispose()
+        drawFont5.Dispose()
         kaitohan = True
         reportmondai()
     End Sub
