@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 乗法除法
 Imports 乗法除法.My.MyProject
 
@@ -12,10 +11,6 @@ Public Class FractionDrillTests
 
     Private Shared Sub Click(d As Form, name As String)
         CType(C(d, name), Button).PerformClick()
-    End Sub
-
-    Private Shared Sub Key(d As Form, name As String, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C(d, name), {New KeyEventArgs(k)})
     End Sub
 
     ''' <summary>Blue of the marked answer area in record cell n: LightCyan when right, Yellow when wrong.</summary>
@@ -38,13 +33,13 @@ Public Class FractionDrillTests
                 Click(d, "Button5")
                 C(d, "TextBox5").Text = o.kotafu * o.kota1
                 Click(d, "Button2")
-                Key(d, "TextBox5", Keys.Enter)
+                Key(C(d, "TextBox5"), Keys.Enter)
                 whole = True
             Else
                 C(d, "TextBox7").Text = o.kota1
                 C(d, "TextBox6").Text = o.kota2
-                If o.kotafu < 0 Then Key(d, "TextBox6", Keys.Subtract)
-                Key(d, "TextBox6", Keys.Enter)
+                If o.kotafu < 0 Then Key(C(d, "TextBox6"), Keys.Subtract)
+                Key(C(d, "TextBox6"), Keys.Enter)
                 frac = True
             End If
             Assert.Equal(n.ToString, C(d, "Label8").Text)
@@ -52,12 +47,12 @@ Public Class FractionDrillTests
             If o.monsu > 75 Then o.monsu = 1
         Loop
         Click(d, "Button1")
-        Key(d, "TextBox6", Keys.Enter)
+        Key(C(d, "TextBox6"), Keys.Enter)
         Assert.Equal("0", C(d, "Label13").Text)
         CType(C(d, "CheckBox1"), CheckBox).Checked = True
         C(d, "TextBox7").Text = o.kota1 + 1
         C(d, "TextBox6").Text = o.kota2
-        Key(d, "TextBox6", Keys.Enter)
+        Key(C(d, "TextBox6"), Keys.Enter)
         Assert.Equal("1", C(d, "Label13").Text)
         Assert.Equal((n * 100 / (n + 1)).ToString, C(d, "Label10").Text)
         Assert.True(how().Visible)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 乗法除法.My.MyProject
 
 ''' <summary>
@@ -8,10 +7,6 @@ Public Class FractionIntegerDrillTests
     Private Shared Function C(f As Form, name As String) As Object
         Return f.Controls.Find(name, True)(0)
     End Function
-
-    Private Shared Sub Key(c As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
-    End Sub
 
     ' Draws problems until ok holds (問題 is shown again, as after grading, to draw the next one).
     Private Shared Sub Draw(d As Form, ok As Func(Of Boolean))

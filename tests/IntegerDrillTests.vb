@@ -13,10 +13,6 @@ Public Class IntegerDrillTests
         Return Enumerable.Range(0, 110 * 30).Any(Function(i) b.GetPixel(x + i Mod 110, y + i \ 110).GetBrightness() < 0.5 AndAlso b.GetPixel(x + i Mod 110, y + i \ 110).A = 255)
     End Function
 
-    Private Shared Sub Enter(box As TextBox)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
-    End Sub
-
     <Fact>
     Public Sub Form11GradesRightWrongAndEmpty()
         Ui.Run(Sub()
@@ -25,17 +21,17 @@ Public Class IntegerDrillTests
                    f.Button1.PerformClick()
                    Assert.Matches("^\([+-][1-9]\)×\([+-][1-9]\)=$", f.s)
                    f.TextBox5.Text = ""
-                   Enter(f.TextBox5)
+                   Key(f.TextBox5, Keys.Enter)
                    Assert.Equal({"1", "0", "0"}, {f.Label6.Text, f.Label8.Text, f.Label2.Text})
                    f.TextBox5.Text = f.kota1.ToString()
-                   Enter(f.TextBox5)
+                   Key(f.TextBox5, Keys.Enter)
                    Assert.Equal({"1", "0", "100"}, {f.Label8.Text, f.Label2.Text, f.Label10.Text})
                    Assert.True(Inked(Forms.Form12.PictureBox1.Image, 0, 0))
                    f.Button1.PerformClick()
                    f.CheckBox1.Checked = True
                    f.TextBox5.Text = "999"
                    f.Button2.PerformClick()
-                   Enter(f.TextBox5)
+                   Key(f.TextBox5, Keys.Enter)
                    Assert.Equal({"1", "1", "50"}, {f.Label8.Text, f.Label2.Text, f.Label10.Text})
                    Assert.True(Forms.Form13.Visible)
                    Assert.True(Inked(Forms.Form12.PictureBox1.Image, 0, 25))
@@ -59,7 +55,7 @@ Public Class IntegerDrillTests
                    Assert.Equal({"1", "0", "0"}, {f.Label6.Text, f.Label8.Text, f.Label2.Text})
                    f.TextBox5.Text = f.kota1.ToString("+0;-0")
                    f.Button2.PerformClick()
-                   Enter(f.TextBox5)
+                   Key(f.TextBox5, Keys.Enter)
                    Assert.Equal({"1", "0", "100"}, {f.Label8.Text, f.Label2.Text, f.Label10.Text})
                    Assert.True(Inked(Forms.Form42.PictureBox1.Image, 0, 0))
                    f.Button1.PerformClick()
@@ -77,7 +73,7 @@ Public Class IntegerDrillTests
                    f.Button1.PerformClick()
                    f.Button6.PerformClick()
                    f.TextBox5.Text = f.kota1.ToString()
-                   Enter(f.TextBox5)
+                   Key(f.TextBox5, Keys.Enter)
                    Assert.Equal({"1", "1"}, {f.Label8.Text, f.Label2.Text})
                    f.Close()
                End Sub)
@@ -104,7 +100,7 @@ Public Class IntegerDrillTests
                    Assert.Equal({"0", "0"}, {f.Label8.Text, f.Label13.Text})
                    f.TextBox5.Text = f.TextBox1.Text
                    f.Button2.PerformClick()
-                   Enter(f.TextBox5)
+                   Key(f.TextBox5, Keys.Enter)
                    Draw71(Function(d) d.kota2 <> 1)
                    f.Button5.PerformClick()
                    If f.kotafu = -1 Then f.Button4.PerformClick()

@@ -41,6 +41,13 @@ Public Module Ui
     End Sub
 
     ''' <summary>
+    ''' Raises c's KeyDown for key k, as a key pressed in it does.
+    ''' </summary>
+    Public Sub Key(c As Control, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>
     ''' Answers the next message box with the given result and hands its text to the caller.
     ''' </summary>
     Public Function AnswerNextMessage(result As DialogResult) As Func(Of String)
