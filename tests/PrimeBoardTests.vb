@@ -1,5 +1,3 @@
-Imports ラベル配列
-
 Public Class PrimeBoardTests
     <Fact>
     Public Sub SieveFindsThe25PrimesUpTo100()

@@ -12,10 +12,6 @@ Public Class Form1
     '/////////////
     Public testlabel() As Label
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
-
-    End Sub
-
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim textin(100) As Integer
         Dim testresult(100) As Integer
@@ -203,7 +199,7 @@ Public Class Form1
         Form3.Show()
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Form4.Show()
     End Sub
 
