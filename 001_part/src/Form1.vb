@@ -13,7 +13,7 @@ Public Class Form1
     Public testlabel() As Label
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim textin(100) As Integer
+        Dim testinput(100) As Integer
         Dim testresult(100) As Integer
         Dim testresultlater(100) As Integer
         Dim i As Integer
@@ -35,11 +35,11 @@ Public Class Form1
 
         Dim testinputlater As Integer
         testinputlater = 2
-        textin(1) = 2
+        testinput(1) = 2
 
         ' 2 is seeded as the first prime because the candidates start at index 3 (values 3 to 100,
         ' testcount 99).
-        testlabel(textin(1)).BackColor = Color.Red
+        testlabel(testinput(1)).BackColor = Color.Red
         TextBox2.Text = "2"
 
         Do
@@ -47,8 +47,8 @@ Public Class Form1
             no = 3
             nono = 1
             Do
-                testlabel(textin(i)).BackColor = Color.Red
-                testlabel(textin(i)).ForeColor = Color.Yellow
+                testlabel(testinput(i)).BackColor = Color.Red
+                testlabel(testinput(i)).ForeColor = Color.Yellow
 
                 ' The divisor is the first entry at index 3, so it matches itself. It gets shaded
                 ' here and turned red again on the next inner pass, and it never enters the
@@ -107,14 +107,14 @@ Public Class Form1
             ' equals the divisor.
             If testresultlater(1) = testinputlater Then ' 最後は同じ数になることは最初と同じ　素数しか残らないから
                 testlabel(testresultlater(1)).BackColor = Color.Red
-                testlabel(textin(i)).ForeColor = Color.Yellow
+                testlabel(testinput(i)).ForeColor = Color.Yellow
                 Label3.Text = i
                 Exit Do
 
             End If
             testinputlater = testresultlater(1) '次の素数として現在残っている中での最小値を代入
             i += 1
-            textin(i) = testinputlater
+            testinput(i) = testinputlater
             TextBox2.Text += "," + testinputlater.ToString
             Label3.Text = i
             ' This caps the passes at 40. There are 25 primes up to 100.
