@@ -20,7 +20,7 @@ Public Class Form11
         Form13.Focus()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form11_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         kirokuhyouji = True
         Button3.Text = "記録非表示"
         monsu = 1
@@ -340,7 +340,7 @@ Public Class Form11
         End If
     End Sub
 
-    Private Sub Form1_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+    Private Sub Form11_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
         Form12.Close()
         Form13.Close()
         Form14.Close()

@@ -21,7 +21,7 @@ Public Class Form123
     ''' <summary>
     ''' jikou sizes its bitmaps from PictureBox1, which follows the form's outer size.
     ''' </summary>
-    Private Sub Form49_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub Form123_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         PictureBox1.Width = Me.Width
         PictureBox1.Height = Me.Height
     End Sub

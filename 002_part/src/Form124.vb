@@ -21,7 +21,7 @@ Public Class Form124
     ''' <summary>
     ''' Keeps PictureBox1 as large as the whole form. jikou sizes both bitmaps from it.
     ''' </summary>
-    Private Sub Form49_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub Form124_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         PictureBox1.Width = Width
         PictureBox1.Height = Height
     End Sub

@@ -18,7 +18,7 @@ Public Class Form127
 
     End Sub
 
-    Private Sub Form49_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
+    Private Sub Form127_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         PictureBox1.Width = Me.Width
         PictureBox1.Height = Me.Height
     End Sub

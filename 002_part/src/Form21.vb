@@ -36,7 +36,7 @@ Public Class Form21
         kotafugoatai()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Form21_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         kirokuhyouji = True
         Button3.Text = "記録非表示"
         monsu = 1
@@ -684,7 +684,7 @@ Public Class Form21
     ''' <summary>
     ''' Closing this drill also closes its companion windows.
     ''' </summary>
-    Private Sub Form1_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+    Private Sub Form21_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
         Form22.Close()
         Form23.Close()
         Form24.Close()

@@ -259,7 +259,7 @@ Public Class Form25
         Loop
     End Sub
 
-    Private Sub Form6_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form25_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         syokyo()
     End Sub
 

@@ -35,7 +35,7 @@ Public Class Form31
     End Sub
 
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form31_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         kirokuhyouji = True
         Button3.Text = "記録非表示"
         monsu = 1
@@ -684,7 +684,7 @@ Public Class Form31
     ''' Form32 to Form35 are default instances, and closing them here keeps them from staying open
     ''' after this screen.
     ''' </summary>
-    Private Sub Form1_Closed(sender As Object, e As EventArgs) Handles Me.Closed
+    Private Sub Form31_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         Form32.Close()
         Form33.Close()
         Form34.Close()

@@ -16,7 +16,7 @@ Public Class Form41
         Form43.Focus()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form41_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         kirokuhyouji = True
         Button3.Text = "記録非表示"
         monsu = 1
@@ -318,7 +318,7 @@ Public Class Form41
         End If
     End Sub
 
-    Private Sub Form1_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+    Private Sub Form41_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
         Form42.Close()
         Form43.Close()
         Form14.Close()
