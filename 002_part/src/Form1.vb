@@ -171,10 +171,7 @@ Public Class Form1
         ' cases also show the message.
         If System.IO.File.Exists(targetExe) Then
             'EXEファイルを起動
-            Dim p As System.Diagnostics.Process
-            ' This must be the same path as targetExe, so that the file that was checked is the
-            ' file that is started.
-            p = System.Diagnostics.Process.Start(filePath + "素数.exe")
+            System.Diagnostics.Process.Start(targetExe)
         Else
             '失敗
             MessageBox.Show("'" + targetExe + "'は存在しません。")
@@ -188,8 +185,7 @@ Public Class Form1
         Dim targetExe = filePath + "グラフ.exe"
         If System.IO.File.Exists(targetExe) Then
             'EXEファイルを起動
-            Dim p As System.Diagnostics.Process
-            p = System.Diagnostics.Process.Start(filePath + "グラフ.exe")
+            System.Diagnostics.Process.Start(targetExe)
         Else
             '失敗
             MessageBox.Show("'" + targetExe + "'は存在しません。")

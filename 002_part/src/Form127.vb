@@ -60,9 +60,9 @@ Public Class Form127
             ' Each step scales red, green and blue by i/100, from 0.01 up to 2.00, so the picture
             ' fades in from black and ends brighter than its source; i = 50 halves every channel.
             ' 200 steps at 100 ms take about 20 seconds.
-            cm.Matrix00 = CSng(i / 100.0!)
-            cm.Matrix11 = CSng(i / 100.0!)
-            cm.Matrix22 = CSng(i / 100.0!)
+            cm.Matrix00 = i / 100.0!
+            cm.Matrix11 = i / 100.0!
+            cm.Matrix22 = i / 100.0!
             ' Alpha and the homogeneous term stay at 1 so only the colour is scaled.
             cm.Matrix33 = 1.0!
             cm.Matrix44 = 1.0!

@@ -35,7 +35,6 @@ Public Class Form25
         Button1.Enabled = False
         kurai = 1
         amari = 1
-        kurai = 1
         ' Finds the largest common divisor of numerator and denominator among 1 to 100, so only
         ' factors up to 100 are cancelled. For example, 4/6 gives 2 and becomes 2/3.
         Do
@@ -59,7 +58,6 @@ Public Class Form25
         End If
         kurai = 1
         amari = 1
-        kurai = 1
         Do
             If bunsi Mod kurai = 0 And bunbo Mod kurai = 0 Then
                 amari = kurai

@@ -53,19 +53,19 @@ Public Class Form27
 
         ' Samples are taken at x = -6 to 6, 40 px per unit, with the origin at pixel (210, 330).
         ' Screen y grows downward, so the value is subtracted from ky.
-        Dim p1 As New Point(CType(-6 * 40 + kx, Integer), CType(ky - -6 * -6 * x_4, Integer))
-        Dim p2 As New Point(CType(-5 * 40 + kx, Integer), CType(ky - -5 * -5 * x_4, Integer))
-        Dim p3 As New Point(CType(-4 * 40 + kx, Integer), CType(ky - -4 * -4 * x_4, Integer))
-        Dim p4 As New Point(CType(-3 * 40 + kx, Integer), CType(ky - -3 * -3 * x_4, Integer))
-        Dim p5 As New Point(CType(-2 * 40 + kx, Integer), CType(ky - -2 * -2 * x_4, Integer))
-        Dim p6 As New Point(CType(-1 * 40 + kx, Integer), CType(ky - -1 * -1 * x_4, Integer))
-        Dim p7 As New Point(CType(0 * 40 + kx, Integer), CType(ky - 0 * 0 * x_4, Integer))
-        Dim p8 As New Point(CType(1 * 40 + kx, Integer), CType(ky - 1 * 1 * x_4, Integer))
-        Dim p9 As New Point(CType(2 * 40 + kx, Integer), CType(ky - 2 * 2 * x_4, Integer))
-        Dim p10 As New Point(CType(3 * 40 + kx, Integer), CType(ky - 3 * 3 * x_4, Integer))
-        Dim p11 As New Point(CType(4 * 40 + kx, Integer), CType(ky - 4 * 4 * x_4, Integer))
-        Dim p12 As New Point(CType(5 * 40 + kx, Integer), CType(ky - 5 * 5 * x_4, Integer))
-        Dim p13 As New Point(CType(6 * 40 + kx, Integer), CType(ky - 6 * 6 * x_4, Integer))
+        Dim p1 As New Point(-6 * 40 + kx, ky - -6 * -6 * x_4)
+        Dim p2 As New Point(-5 * 40 + kx, ky - -5 * -5 * x_4)
+        Dim p3 As New Point(-4 * 40 + kx, ky - -4 * -4 * x_4)
+        Dim p4 As New Point(-3 * 40 + kx, ky - -3 * -3 * x_4)
+        Dim p5 As New Point(-2 * 40 + kx, ky - -2 * -2 * x_4)
+        Dim p6 As New Point(-1 * 40 + kx, ky - -1 * -1 * x_4)
+        Dim p7 As New Point(0 * 40 + kx, ky - 0 * 0 * x_4)
+        Dim p8 As New Point(1 * 40 + kx, ky - 1 * 1 * x_4)
+        Dim p9 As New Point(2 * 40 + kx, ky - 2 * 2 * x_4)
+        Dim p10 As New Point(3 * 40 + kx, ky - 3 * 3 * x_4)
+        Dim p11 As New Point(4 * 40 + kx, ky - 4 * 4 * x_4)
+        Dim p12 As New Point(5 * 40 + kx, ky - 5 * 5 * x_4)
+        Dim p13 As New Point(6 * 40 + kx, ky - 6 * 6 * x_4)
         Dim pts() As Point = {p1, p2, p3, p4, p5, p6, p7, p8, p9, p10, p11, p12, p13}
         irob = Brushes.Black
         Call irokime()
@@ -106,21 +106,21 @@ Public Class Form27
             If s.Length = 1 Then
                 s = "  " & s
             End If
-            g.DrawString(s, fnt, Brushes.Black, CType(i * 40, Single), 330)
+            g.DrawString(s, fnt, Brushes.Black, i * 40, 330)
         Next
         For i = 1 To 8
-            s = (i).ToString
+            s = i.ToString
             If s.Length = 1 Then
                 s = "  " & s
             End If
-            g.DrawString(s, fnt, Brushes.Black, 190, CType(320 - i * 40, Single))
+            g.DrawString(s, fnt, Brushes.Black, 190, 320 - i * 40)
         Next
         For i = 1 To 8
             s = (i * -1).ToString
             If s.Length = 1 Then
                 s = "  " & s
             End If
-            g.DrawString(s, fnt, Brushes.Black, 190, CType(320 + i * 40, Single))
+            g.DrawString(s, fnt, Brushes.Black, 190, 320 + i * 40)
         Next
 
     End Sub
@@ -214,19 +214,19 @@ Public Class Form27
             xk = xk * -1
         End If
 
-        Dim p1 As New Point(CType(-6 * 40 + kx, Integer), CType(ky - -6 * -6 * xk, Integer))
-        Dim p2 As New Point(CType(-5 * 40 + kx, Integer), CType(ky - -5 * -5 * xk, Integer))
-        Dim p3 As New Point(CType(-4 * 40 + kx, Integer), CType(ky - -4 * -4 * xk, Integer))
-        Dim p4 As New Point(CType(-3 * 40 + kx, Integer), CType(ky - -3 * -3 * xk, Integer))
-        Dim p5 As New Point(CType(-2 * 40 + kx, Integer), CType(ky - -2 * -2 * xk, Integer))
-        Dim p6 As New Point(CType(-1 * 40 + kx, Integer), CType(ky - -1 * -1 * xk, Integer))
-        Dim p7 As New Point(CType(0 * 40 + kx, Integer), CType(ky - 0 * 0 * xk, Integer))
-        Dim p8 As New Point(CType(1 * 40 + kx, Integer), CType(ky - 1 * 1 * xk, Integer))
-        Dim p9 As New Point(CType(2 * 40 + kx, Integer), CType(ky - 2 * 2 * xk, Integer))
-        Dim p10 As New Point(CType(3 * 40 + kx, Integer), CType(ky - 3 * 3 * xk, Integer))
-        Dim p11 As New Point(CType(4 * 40 + kx, Integer), CType(ky - 4 * 4 * xk, Integer))
-        Dim p12 As New Point(CType(5 * 40 + kx, Integer), CType(ky - 5 * 5 * xk, Integer))
-        Dim p13 As New Point(CType(6 * 40 + kx, Integer), CType(ky - 6 * 6 * xk, Integer))
+        Dim p1 As New Point(-6 * 40 + kx, ky - -6 * -6 * xk)
+        Dim p2 As New Point(-5 * 40 + kx, ky - -5 * -5 * xk)
+        Dim p3 As New Point(-4 * 40 + kx, ky - -4 * -4 * xk)
+        Dim p4 As New Point(-3 * 40 + kx, ky - -3 * -3 * xk)
+        Dim p5 As New Point(-2 * 40 + kx, ky - -2 * -2 * xk)
+        Dim p6 As New Point(-1 * 40 + kx, ky - -1 * -1 * xk)
+        Dim p7 As New Point(0 * 40 + kx, ky - 0 * 0 * xk)
+        Dim p8 As New Point(1 * 40 + kx, ky - 1 * 1 * xk)
+        Dim p9 As New Point(2 * 40 + kx, ky - 2 * 2 * xk)
+        Dim p10 As New Point(3 * 40 + kx, ky - 3 * 3 * xk)
+        Dim p11 As New Point(4 * 40 + kx, ky - 4 * 4 * xk)
+        Dim p12 As New Point(5 * 40 + kx, ky - 5 * 5 * xk)
+        Dim p13 As New Point(6 * 40 + kx, ky - 6 * 6 * xk)
         Dim pts() As Point = {p1, p2, p3, p4, p5, p6, p7, p8, p9, p10, p11, p12, p13}
         irob = Brushes.Black
         Call irokime()

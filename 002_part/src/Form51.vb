@@ -1140,7 +1140,7 @@ Public Class Form51
     ''' Single.ToString prints it.
     ''' </summary>
     Private Sub TextBox5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox5.KeyPress
-        Dim keysEn = DirectCast(e, KeyPressEventArgs)
+        Dim keysEn = e
 
         '0～9 以外が入力されていた時の処理
         If (keysEn.KeyChar < "0"c OrElse "9"c < keysEn.KeyChar) AndAlso keysEn.KeyChar <> ControlChars.Back AndAlso keysEn.KeyChar <> "-"c AndAlso keysEn.KeyChar <> "."c Then

@@ -173,8 +173,7 @@ Public Class Form61
             ' The dividend is built as a multiple of the divisor, so after reduction the answer is
             ' a whole number, e.g. 7*3 = 21 and 21÷3 = 7.
             ba1 = ra.Next(1, 10) '割る数
-            Dim DD As Integer = (fa1 * ba1)
-            fa1 = DD 'わられる数
+            fa1 = fa1 * ba1 'わられる数
             b1 = CStr(ba1)
             f1 = CStr(fa1)
         End If
@@ -309,9 +308,9 @@ Public Class Form61
         h1.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic '補完方法の指定
         If Form62.PictureBox1.Image Is Nothing Then
         Else
-            Dim DDDDD As New Bitmap(Form62.PictureBox1.Image)
-            h1.DrawImage(DDDDD, 0, 0, Form62.PictureBox1.Width, Form62.PictureBox1.Height)
-            DDDDD.Dispose()
+            Dim bmpall As New Bitmap(Form62.PictureBox1.Image)
+            h1.DrawImage(bmpall, 0, 0, Form62.PictureBox1.Width, Form62.PictureBox1.Height)
+            bmpall.Dispose()
         End If
         h1.DrawImage(d, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
         h1.Dispose()
@@ -336,9 +335,9 @@ Public Class Form61
         h1.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic '補完方法の指定
         If Form62.PictureBox1.Image Is Nothing Then
         Else
-            Dim DDDDD As New Bitmap(Form62.PictureBox1.Image)
-            h1.DrawImage(DDDDD, 0, 0, Form62.PictureBox1.Width, Form62.PictureBox1.Height)
-            DDDDD.Dispose()
+            Dim bmpall As New Bitmap(Form62.PictureBox1.Image)
+            h1.DrawImage(bmpall, 0, 0, Form62.PictureBox1.Width, Form62.PictureBox1.Height)
+            bmpall.Dispose()
         End If
         h1.DrawImage(d, (monsux - 1) * 150, (monsuy - 1) * 30, 110, 30)
         h1.Dispose()
@@ -354,8 +353,8 @@ Public Class Form61
         Button2.Hide()
         Button1.Show()
         '答えわわせ
-        Dim DDDD As New Bitmap(PictureBox1.Image)
-        Dim g As Graphics = Graphics.FromImage(DDDD)
+        Dim bmp As New Bitmap(PictureBox1.Image)
+        Dim g As Graphics = Graphics.FromImage(bmp)
         Dim p As New Pen(Color.Black, 5)
         Dim fnt As New Font("Arial", 40) '問題の数
         Dim kotadecimal As Single
@@ -449,7 +448,7 @@ Public Class Form61
             g.DrawString(TextBox7.Text, fnt, Brushes.Black, 323 + (47 + 25 * Math.Max(gcha2, kcha2)) / (gcha2 + 1), 10)
             g.DrawString(TextBox6.Text, fnt, Brushes.Black, 323 + (47 + 25 * Math.Max(gcha2, kcha2)) / (kcha2 + 1), 69)
         End If
-        PictureBox1.Image = DDDD
+        PictureBox1.Image = bmp
         PictureBox1.BringToFront()
         g.Dispose()
         p.Dispose()

@@ -127,7 +127,6 @@ Public Class Form71
 
         PictureBox1.BringToFront()
 
-        Dim fnt As Font = New System.Drawing.Font("ＭＳ　Ｐゴシック", 40)
         ' Only the expression area left of x = 310 is cleared. kurikaito draws the marked answer
         ' on a copy, so canvas itself never holds it.
         gg.FillRectangle(Brushes.White, 0, 0, 309, 130)
@@ -206,7 +205,7 @@ Public Class Form71
                 End Select
                 arima = dotsu(mozisu)
                 rui(ari1 + arima, sisu1)
-                gg.DrawString(mozisu, fnt, Brushes.Black, 100, 40)
+                gg.DrawString(mozisu, fnt, Brushes.Black, ari1, 40)
                 gg.DrawString("=", fnt, Brushes.Black, 270, 40)
                 PictureBox1.Image = canvas
                 fugofa = -1
@@ -1012,7 +1011,7 @@ Public Class Form71
         If sisu < 2 Then
             bar = 90
         Else
-            maed2.DrawString(CInt(sisu), fnt2, Brushes.Black, 92, 10)
+            maed2.DrawString(sisu, fnt2, Brushes.Black, 92, 10)
             bar = 95
         End If
         Dim maed1c = New Bitmap(maed1)
@@ -1045,7 +1044,7 @@ Public Class Form71
         If sisu < 2 Then
             bar = 106
         Else
-            maed2.DrawString(CInt(sisu), fnt2, Brushes.Black, 108, 10)
+            maed2.DrawString(sisu, fnt2, Brushes.Black, 108, 10)
             bar = 111
         End If
 
@@ -1068,7 +1067,7 @@ Public Class Form71
         If sisu < 2 Then
             bar = 110
         Else
-            maed2.DrawString(CInt(sisu), fnt2, Brushes.Black, 90, 70)
+            maed2.DrawString(sisu, fnt2, Brushes.Black, 90, 70)
             bar = 112
         End If
 
@@ -1095,14 +1094,14 @@ Public Class Form71
         If sisu1 < 2 Then
             bar = 112
         Else
-            maed2.DrawString(CInt(sisu1), fnt2, Brushes.Black, 90, 5)
+            maed2.DrawString(sisu1, fnt2, Brushes.Black, 90, 5)
             bar = 112
         End If
 
         If sisu2 < 2 Then
             bar = 112
         Else
-            maed2.DrawString(CInt(sisu2), fnt2, Brushes.Black, 90, 70)
+            maed2.DrawString(sisu2, fnt2, Brushes.Black, 90, 70)
             bar = 112
         End If
         Dim maed1c = New Bitmap(maed1)
@@ -1118,7 +1117,6 @@ Public Class Form71
     ''' below 2 leaves the block blank and returns 0.
     ''' </summary>
     Function rui(iti As Integer, sisu As Integer) As Integer
-        Dim myPen As New Pen(Color.Black, 4)
         Dim maed1 As New Bitmap(140, 200)
         Dim maed2 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(maed1)
         maed2.FillRectangle(Brushes.White, 0, 0, 140, 200)
@@ -1127,7 +1125,7 @@ Public Class Form71
         If sisu < 2 Then
             bar = 0
         Else
-            maed2.DrawString(CInt(sisu), fnt2, Brushes.Black, 0, 37)
+            maed2.DrawString(sisu, fnt2, Brushes.Black, 0, 37)
             bar = 15
         End If
 
