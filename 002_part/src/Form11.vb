@@ -104,20 +104,20 @@ Public Class Form11
         Dim rnd As New Random()
         Dim a As Integer
         a = rnd.Next(0, 2)
-        Dim f1 As Integer
+        Dim a1 As Integer
 
-        Dim s As Integer
-        s = rnd.Next(0, 2)
-        If s = 1 Then
+        Dim fugo1 As Integer
+        fugo1 = rnd.Next(0, 2)
+        If fugo1 = 1 Then
             fugof = "+"
             fugofa = 1
         Else
             fugof = "-"
             fugofa = -1
         End If
-        Dim t As Integer
-        t = rnd.Next(0, 2)
-        If t = 1 Then
+        Dim fugo2 As Integer
+        fugo2 = rnd.Next(0, 2)
+        If fugo2 = 1 Then
             fugob = "+"
             fugoba = 1
         Else
@@ -127,25 +127,24 @@ Public Class Form11
 
 
         ' Operands are 1 to 9, so the product runs from -81 to 81.
-        f1 = rnd.Next(1, 10)
-        Me.f1 = f1.ToString()
+        a1 = rnd.Next(1, 10)
+        f1 = a1.ToString()
         ba1 = rnd.Next(1, 10)
-        Me.b1 = ba1.ToString
+        b1 = ba1.ToString
 
-        ' The local f1 and s hide the fields, so the fields are set through Me and the text shows
-        ' unsigned digits inside the brackets.
-        Me.s = "(" & fugof & f1 & ")" & "×" & "(" & fugob & b1 & ")" & "="
-        g1.DrawString(Me.s, Font1, Brushes.Black, 10, 15)
+        ' The text shows unsigned digits inside the brackets.
+        s = "(" & fugof & f1 & ")" & "×" & "(" & fugob & b1 & ")" & "="
+        g1.DrawString(s, Font1, Brushes.Black, 10, 15)
         g1.Dispose()
         Font1.Dispose()
         canvas.Dispose()
 
         PictureBox1.Image = bitmap1
-        ' Signs are applied only after the text is built; for (-3)×(+4), f1 becomes -3, ba1
+        ' Signs are applied only after the text is built; for (-3)×(+4), a1 becomes -3, ba1
         ' becomes 4 and kota1 becomes -12.
-        f1 = f1 * fugofa
+        a1 = a1 * fugofa
         ba1 = ba1 * fugoba
-        kota1 = f1 * ba1
+        kota1 = a1 * ba1
         TextBox1.Text = kota1
         TextBox5.BringToFront()
         TextBox5.Focus()
@@ -273,10 +272,7 @@ Public Class Form11
         Button1.Show()
         Dim canvas As New Bitmap(PictureBox1.Image)
         Dim g As Graphics = Graphics.FromImage(canvas)
-        Dim p As New Pen(Color.Black, 5)
         Dim Font1 As New Font("ＭＳ ゴシック", 40)
-        Dim b As Single
-        b = kota1 / kota2 * kotafu
 
         ' An empty answer is not graded; the answer button comes back and no count changes.
         If (TextBox5.Text = "") Then
@@ -313,7 +309,6 @@ Public Class Form11
             reportmondai()
         End If
         g.Dispose()
-        p.Dispose()
         Font1.Dispose()
 
 

@@ -159,47 +159,47 @@ Public Class Form21
         ' for the common factor, since 10/10 still reduces through 5.
         Dim bunsi As Integer = rnd.Next(1, 11)
         Dim bunbo As Integer = rnd.Next(2, 11)
-        Dim kotae As Integer = 1
+        Dim yaku As Integer = 1
         Dim a As Integer = 1
         Do
             If bunsi Mod a = 0 And bunbo Mod a = 0 Then
-                kotae = a
+                yaku = a
             End If
             a += 1
         Loop Until a > 9
 
-        bunsi /= kotae
-        bunbo /= kotae
+        bunsi /= yaku
+        bunbo /= yaku
 
         ' When the reduced fraction is a whole number, the original denominator is kept and one is
         ' taken from the original numerator, so an operand is never an integer. Example: 6/3
         ' reduces to 2/1 and becomes 5/3; 10/10 becomes 9/10. N-1 and D share no factor when D
         ' divides N, so the result stays reduced.
         If bunsi Mod bunbo = 0 Then
-            bunsi = bunsi * kotae - 1
-            bunbo = bunbo * kotae
+            bunsi = bunsi * yaku - 1
+            bunbo = bunbo * yaku
         End If
 
         f1 = bunsi.ToString
         f2 = bunbo.ToString
         ba1 = rnd.Next(1, 11)
         ba2 = rnd.Next(2, 11)
-        kotae = 1
+        yaku = 1
         a = 1
 
         Do
             If ba1 Mod a = 0 And ba2 Mod a = 0 Then
-                kotae = a
+                yaku = a
             End If
             a += 1
         Loop Until a > 9
 
-        ba1 /= kotae
-        ba2 /= kotae
+        ba1 /= yaku
+        ba2 /= yaku
 
         If ba1 Mod ba2 = 0 Then
-            ba1 = ba1 * kotae - 1
-            ba2 = ba2 * kotae
+            ba1 = ba1 * yaku - 1
+            ba2 = ba2 * yaku
         End If
         b1 = ba1.ToString
         b2 = ba2.ToString
@@ -240,19 +240,19 @@ Public Class Form21
         ba1 = ba1 * fugoba
         kota2 = bunbo * ba2
         kota1 = bunsi * ba1
-        kotae = 1
+        yaku = 1
         a = 1
         ' Both products are at most 100 in size, so searching divisors up to 100 finds the full
         ' common factor. Example: (-3/4)×(+2/9) gives -6/36, which reduces to -1/6.
         Do
             If kota1 Mod a = 0 And kota2 Mod a = 0 Then
-                kotae = a
+                yaku = a
             End If
             a += 1
         Loop Until a > 100
 
-        kota1 /= kotae
-        kota2 /= kotae
+        kota1 /= yaku
+        kota2 /= yaku
         ' Numerators are at least 1, so the product is never zero. The sign goes to kotafu and
         ' kota1 keeps the magnitude.
         If kota1 >= 0 Then
@@ -470,7 +470,7 @@ Public Class Form21
         End If
 
         ' The rate is correct × 100 / problems shown, computed as a Double. Two correct out of
-        ' three shows 66.66666666666667.
+        ' three shows 66.6666666666667.
         Label10.Text = (Int32.Parse(Label8.Text) * 100 / Int32.Parse(Label6.Text)).ToString
         If uekai = 3 Then
             g.DrawString(TextBox5.Text, Fonta, Brushes.Black, 310, 40)

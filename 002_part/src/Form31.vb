@@ -73,7 +73,7 @@ Public Class Form31
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Once monsu passes 76 no free record cell is left, so no new problem is made.
+        ' Past problem 76 no new problem is made and Form123 is shown instead.
         If monsu > 76 Then
             Form123.Show()
             Form123.BringToFront()
@@ -127,11 +127,11 @@ Public Class Form31
         dg0.DrawLine(aka0, 205, 69, 255, 69)
 
 
-        Dim rnd3 As System.Random = New System.Random()
-        Dim faran As Integer = rnd3.Next(0, 2)
+        Dim rnd As System.Random = New System.Random()
+        Dim faran As Integer = rnd.Next(0, 2)
         fugo = "÷"
         dg0.DrawString(fugo, font0, Brushes.Black, 113, 40)
-        Dim fran As Integer = rnd3.Next(0, 2)
+        Dim fran As Integer = rnd.Next(0, 2)
         If fran = 1 Then
             fugof = "+"
             fugofa = 1
@@ -141,7 +141,7 @@ Public Class Form31
             fugofa = -1
             dg0.DrawString(fugof, font0, Brushes.Black, 16, 40)
         End If
-        Dim bran As Integer = rnd3.Next(0, 2)
+        Dim bran As Integer = rnd.Next(0, 2)
         If bran = 1 Then
             fugob = "+"
             fugoba = 1
@@ -153,33 +153,30 @@ Public Class Form31
         End If
 
         '符号のついた分数の除法
-        Dim ran32 As Integer = rnd3.Next(1, 11)
-        Dim ran42 As Integer = rnd3.Next(2, 11)
+        Dim bunsi As Integer = rnd.Next(1, 11)
+        Dim bunbo As Integer = rnd.Next(2, 11)
 
         ' Takes the largest common divisor up to 9, which covers every pair from 1..10 except
         ' 10/10. Because a divides both values, the later / gives an exact whole result.
         Dim a As Integer = 1
         For i = 1 To 9
-            If ran32 Mod i = 0 And ran42 Mod i = 0 Then a = i
+            If bunsi Mod i = 0 And bunbo Mod i = 0 Then a = i
         Next
-        ran32 = ran32 / a
-        ran42 = ran42 / a
+        bunsi = bunsi / a
+        bunbo = bunbo / a
         ' A reduced fraction that comes out whole becomes (n·a−1)/(d·a), which is never whole and
         ' is already in lowest terms. Examples: 6/3 reduces to 2/1 and becomes 5/3; 10/10 reduces
         ' to 2/2 and becomes 9/10.
-        If ran32 Mod ran42 = 0 Then
-            ran32 = ran32 * a - 1
-            ran42 = ran42 * a
+        If bunsi Mod bunbo = 0 Then
+            bunsi = bunsi * a - 1
+            bunbo = bunbo * a
         End If
 
-        f1 = ran32.ToString
-        f2 = ran42.ToString
+        f1 = bunsi.ToString
+        f2 = bunbo.ToString
 
-        Dim ran1432 As Integer = rnd3.Next(1, 11)
-        Dim ran1442 As Integer = rnd3.Next(2, 11)
-
-        ba1 = ran1432
-        ba2 = ran1442
+        ba1 = rnd.Next(1, 11)
+        ba2 = rnd.Next(2, 11)
 
         a = 1
         For i = 1 To 9
@@ -197,7 +194,7 @@ Public Class Form31
 
 
         ' A two-digit 10 starts 16 px further left so it stays centred over the bar.
-        If ran32 = 10 Then
+        If bunsi = 10 Then
             dg0.DrawString(f1, font0, Brushes.Black, 39, 15)
         Else
             dg0.DrawString(f1, font0, Brushes.Black, 55, 15)
@@ -207,7 +204,7 @@ Public Class Form31
         Else
             dg0.DrawString(b1, font0, Brushes.Black, 206, 15)
         End If
-        If ran42 = 10 Then
+        If bunbo = 10 Then
             dg0.DrawString(f2, font0, Brushes.Black, 39, 65)
         Else
             dg0.DrawString(f2, font0, Brushes.Black, 55, 65)
@@ -227,11 +224,11 @@ Public Class Form31
         ' The signs go on the first numerator and on ba2, which becomes a numerator once inverted.
         ' Example: −3/4 ÷ +5/2 gives −6/20, reduced to −3/10, so kota1 = 3, kota2 = 10, kotafu =
         ' −1.
-        ran32 = ran32 * fugofa
+        bunsi = bunsi * fugofa
         ba2 = ba2 * fugoba
         '分数の除法は逆数をかける
-        kota2 = ran42 * ba1
-        kota1 = ran32 * ba2
+        kota2 = bunbo * ba1
+        kota1 = bunsi * ba2
 
         a = 1
         ' Each product is at most 10×10 = 100, so divisors up to 100 find the full common divisor.

@@ -92,16 +92,16 @@ Public Class Form41
             graphicsx.DrawImage(bitmapx, 0, 0, 300, 200)
             Dim r as new Random
             Dim fuugou As integer=r.Next(0,2)
-            Dim fored1 As integer=r.Next(0,2)
-            if fored1=1 Then
+            Dim fugo1 As integer=r.Next(0,2)
+            if fugo1=1 Then
                 fugof="+"
                 fugofa=1
             else
                 fugof="-"
                 fugofa=-1
             end If
-            Dim fore3 As integer=r.Next(0,2)
-            if fore3=1 Then
+            Dim fugo2 As integer=r.Next(0,2)
+            if fugo2=1 Then
                 fugob="+"
                 fugoba=1
             else
@@ -162,19 +162,19 @@ Public Class Form41
             monsuy = 20
         End If
         monsux = Math.Ceiling(monsu / 20)
-        Dim declarationbmp As New Bitmap(PictureBox1.Image)
-        Dim canvasx As Graphics = Graphics.FromImage(canvasall)
+        Dim canvas As New Bitmap(PictureBox1.Image)
+        Dim g As Graphics = Graphics.FromImage(canvasall)
         ' The shown log image is normally canvasall itself, so it is copied to a separate bitmap
         ' before being drawn back onto canvasall.
         If Form42.PictureBox1.Image IsNot Nothing Then
-            Dim graphicsOld As New Bitmap(Form42.PictureBox1.Image)
-            canvasx.DrawImage(graphicsOld, 0, 0, Form42.PictureBox1.Width, Form42.PictureBox1.Height)
-            graphicsOld.Dispose()
+            Dim canvas1 As New Bitmap(Form42.PictureBox1.Image)
+            g.DrawImage(canvas1, 0, 0, Form42.PictureBox1.Width, Form42.PictureBox1.Height)
+            canvas1.Dispose()
         End If
-        canvasx.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        canvasx.DrawImage(declarationbmp, (monsux-1)*150, (monsuy-1)*25, 110, 30)
-        canvasx.Dispose()
-        declarationbmp.Dispose()
+        g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+        g.DrawImage(canvas, (monsux-1)*150, (monsuy-1)*25, 110, 30)
+        g.Dispose()
+        canvas.Dispose()
         Form42.PictureBox1.Image = canvasall
     End Sub
     Sub kaitomae()
@@ -230,19 +230,19 @@ Public Class Form41
             monsuy = 20
         End If
         monsux = Math.Ceiling(monsu / 20)
-        Dim declarationbmp As New Bitmap(PictureBox1.Image)
+        Dim canvas As New Bitmap(PictureBox1.Image)
 
-        Dim canvasx As Graphics = Graphics.FromImage(canvasall)
+        Dim g As Graphics = Graphics.FromImage(canvasall)
 
         If Form42.PictureBox1.Image IsNot Nothing Then
-            Dim graphicsOld As New Bitmap(Form42.PictureBox1.Image)
-            canvasx.DrawImage(graphicsOld, 0, 0, Form42.PictureBox1.Width, Form42.PictureBox1.Height)
-            graphicsOld.Dispose()
+            Dim canvas1 As New Bitmap(Form42.PictureBox1.Image)
+            g.DrawImage(canvas1, 0, 0, Form42.PictureBox1.Width, Form42.PictureBox1.Height)
+            canvas1.Dispose()
         End If
-        canvasx.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        canvasx.DrawImage(declarationbmp, (monsux-1)*150, (monsuy-1)*25, 110, 30)
-        canvasx.Dispose()
-        declarationbmp.Dispose()
+        g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+        g.DrawImage(canvas, (monsux-1)*150, (monsuy-1)*25, 110, 30)
+        g.Dispose()
+        canvas.Dispose()
         Form42.PictureBox1.Image = canvasall
         ' monsu advances only after the answered image has overwritten the same log slot that
         ' monde filled when the problem was shown.
@@ -254,10 +254,8 @@ Public Class Form41
         Button1.Show()
 
         Dim bmpsou As New Bitmap(PictureBox1.Image)
-        Dim graphicsForDeclaration As Graphics = Graphics.FromImage(bmpsou)
-        Dim penWhite As New Pen(Color.Black, 5)
+        Dim g As Graphics = Graphics.FromImage(bmpsou)
         Dim fnt = New Font("ＭＳ ゴシック", 40)
-        Dim kota3 as Single = CSng((kota1 / kota2) * kotafu)
         ' An empty answer restores the check button and changes no count.
         If TextBox5.Text = "" Then
             Button1.Hide()
@@ -270,12 +268,12 @@ Public Class Form41
             If Double.TryParse(TextBox5.Text, kotae) AndAlso kota1 = kotae Then
                 ' The filled band covers the area where the typed answer is drawn next, so the
                 ' colour marks the result.
-                graphicsForDeclaration.FillRectangle(Brushes.LightCyan, 310, 10, 365, 60)
+                g.FillRectangle(Brushes.LightCyan, 310, 10, 365, 60)
                 kaitogosei()
                 Button1.Focus()
                 Label8.Text = (Integer.Parse(Label8.Text) + 1).ToString
             Else
-                graphicsForDeclaration.FillRectangle(Brushes.Yellow, 310, 10, 365, 60)
+                g.FillRectangle(Brushes.Yellow, 310, 10, 365, 60)
                 kaitogomati()
                 Label2.Text = (Integer.Parse(Label2.Text) + 1).ToString
                 If CheckBox1.Checked = True Then
@@ -286,14 +284,13 @@ Public Class Form41
             ' Rate is correct × 100 ÷ problems shown, as floating division: 2 of 3 gives 66.666….
             ' Label6 grows when each problem appears, so unanswered problems lower the rate.
             Label10.Text = ((Integer.Parse(Label8.Text) * 100) / Integer.Parse(Label6.Text)).ToString()
-            graphicsForDeclaration.DrawString(TextBox5.Text, fnt, Brushes.Black, 310, 15)
+            g.DrawString(TextBox5.Text, fnt, Brushes.Black, 310, 15)
             PictureBox1.Image = bmpsou
             PictureBox1.BringToFront()
             kaitohan = True
             reportmondai()
         End If
-        graphicsForDeclaration.Dispose()
-        penWhite.Dispose()
+        g.Dispose()
         fnt.Dispose()
     End Sub
 
