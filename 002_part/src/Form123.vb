@@ -10,7 +10,7 @@ Public Class Form123
     End Sub
     ''' <summary>
     ''' Spins for waittime milliseconds, calling DoEvents so each fade step is painted; other
-    ''' events, Button1 clicks included, run meanwhile.
+    ''' events run meanwhile.
     ''' </summary>
     Private Sub Wait(ByVal waittime As Long)
         Dim start As Long = timeGetTime()

@@ -64,7 +64,7 @@ Public Class Form124
         Dim comment As String
         Dim f3 As New Font("ＭＳ　Ｐゴシック", 12)
         comment = ""
-        ' Label10 must hold a whole number, or CInt throws.
+        ' Label10 must hold a number, or CInt throws; a fraction is rounded.
         tadasii = CInt(Form41.Label10.Text)
         hiduke = "問題数100で正答率" & tadasii & "％です。"
         ' Scores below 80 get no remark, and comment stays empty.

@@ -31,10 +31,10 @@ Public Class Form127
         Dim cm As New System.Drawing.Imaging.ColorMatrix()
         Dim r As Rectangle
         Dim ia As New System.Drawing.Imaging.ImageAttributes()
-        Dim i, ansewar As Integer
-        Dim meddage As String
+        Dim i, answer As Integer
+        Dim message As String
         Dim wfont As New Font("ＭＳ　Ｐゴシック", 12)
-        Dim reset As String
+        Dim result As String
 
         MAbmp = New Bitmap(PictureBox1.Width, PictureBox1.Height)
 
@@ -79,26 +79,26 @@ Public Class Form127
         g2bmp.Dispose()
         g2gr.Dispose()
 
-        ' Label10 must hold a whole-number percentage; other text makes CInt throw.
-        ansewar = CInt(Form71.Label10.Text)
-        reset = "問題数100で正答率" & ansewar & "％です。"
+        ' Label10 must hold a number; other text makes CInt throw, and a fraction is rounded.
+        answer = CInt(Form71.Label10.Text)
+        result = "問題数100で正答率" & answer & "％です。"
 
-        If ansewar = 100 Then
-            meddage = "とっても素晴らしい！よく出来ました！"
-        ElseIf ansewar >= 90 And ansewar < 100 Then
-            meddage = "あともう一歩ミスに注意しましょう。"
-        ElseIf ansewar >= 80 And ansewar < 90 Then
-            meddage = "ミス注意！あと少しの努力で成績アップ！"
+        If answer = 100 Then
+            message = "とっても素晴らしい！よく出来ました！"
+        ElseIf answer >= 90 And answer < 100 Then
+            message = "あともう一歩ミスに注意しましょう。"
+        ElseIf answer >= 80 And answer < 90 Then
+            message = "ミス注意！あと少しの努力で成績アップ！"
         Else
             ' Below 80 nothing is drawn under the score.
-            meddage = ""
+            message = ""
 
         End If
 
         ' The text is drawn over the last, brightest frame.
-        MAgr.DrawString(reset, wfont, Brushes.BlueViolet, 20, 40)
+        MAgr.DrawString(result, wfont, Brushes.BlueViolet, 20, 40)
 
-        MAgr.DrawString(meddage, wfont, Brushes.Red, 20, 60)
+        MAgr.DrawString(message, wfont, Brushes.Red, 20, 60)
 
         PictureBox1.Image = MAbmp
 

@@ -9,7 +9,7 @@ Public Class Form17
         Dim T As Int64
         T = timeGetTime()
         ' The loop polls elapsed milliseconds; DoEvents keeps the window painting, and other
-        ' events, including another Button1 click, are handled before Wait returns.
+        ' events are handled before Wait returns.
         Do While timeGetTime() - T < waittime
             'タイマーに指定された時間が経過するまで待機する
             Application.DoEvents() '処理中もウインドウイベントを処理する
@@ -126,14 +126,14 @@ Public Class Form17
             Next
         End If
         Dim hosoku As String = "補足" & vbLf & "時間と距離のグラフは，" & vbLf & "   速さが一定のとき，" & vbLf & "　　　時間と距離は比例する" & vbLf & "比例するとき，傾きが一定" & vbLf & vbLf & "グラフの傾きはｙの値÷xの値" & vbLf & "  速さ＝距離÷時間より" & vbLf & "  グラフの傾きが速さである。"
-        Dim ｎ As Integer = hosoku.Length
+        Dim n As Integer = hosoku.Length
 
-        For ｓ = 1 To ｎ
+        For s = 1 To n
 
-            Label16.Text = Strings.Left(hosoku, ｓ)
+            Label16.Text = Strings.Left(hosoku, s)
             Wait(100)
 
-        Next ｓ
+        Next s
 
         Button1.Text = "説明終了"
         Button1.BackColor = Color.Red
@@ -143,7 +143,7 @@ Public Class Form17
 
     Public Sub gra1()
         Dim a As Integer
-        Dim imageBuilder As Bitmap
+        Dim canvas As Bitmap
         Dim g As Graphics
         Dim ft9 As Font
         Dim p2 As Pen
@@ -152,8 +152,8 @@ Public Class Form17
         Dim down As String
 
         ft9 = New Font("ＭＳ　Ｐ明朝", 9)
-        imageBuilder = New Bitmap(PictureBox1.Width, PictureBox1.Height)
-        g = Graphics.FromImage(imageBuilder)
+        canvas = New Bitmap(PictureBox1.Width, PictureBox1.Height)
+        g = Graphics.FromImage(canvas)
         p2 = New Pen(Color.Black, 3)
         p3 = New Pen(Color.Black, 1)
         Label3.Show()
@@ -220,7 +220,7 @@ Public Class Form17
         Else
             g.DrawLine(p2, 10, 10, 410, 410)
         End If
-        PictureBox1.Image = imageBuilder
+        PictureBox1.Image = canvas
         g.Dispose()
         ft9.Dispose()
         p2.Dispose()
@@ -236,7 +236,7 @@ Public Class Form17
         ' Only digits, Backspace, "+" and "-" get through.
         If e.KeyChar < "0"c OrElse "9"c < e.KeyChar Then
             If e.KeyChar <> ControlChars.Back Then
-                If e.KeyChar <> ControlChars.Back AndAlso e.KeyChar <> "+"c AndAlso
+                If e.KeyChar <> "+"c AndAlso
                     e.KeyChar <> "-"c Then e.Handled = True
             End If
         End If

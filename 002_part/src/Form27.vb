@@ -49,23 +49,23 @@ Public Class Form27
         ' Pixels per unit of x², rounded before it is multiplied by x². For example, a = 2 gives
         ' 80, so x = 1 is drawn at (250, 250) and x = 3 at y = 330 - 720 = -390, which is above
         ' the bitmap and gets clipped.
-        Dim x_4 As Integer = CType(40 * a, Integer)
+        Dim xk As Integer = CType(40 * a, Integer)
 
         ' Samples are taken at x = -6 to 6, 40 px per unit, with the origin at pixel (210, 330).
         ' Screen y grows downward, so the value is subtracted from ky.
-        Dim p1 As New Point(-6 * 40 + kx, ky - -6 * -6 * x_4)
-        Dim p2 As New Point(-5 * 40 + kx, ky - -5 * -5 * x_4)
-        Dim p3 As New Point(-4 * 40 + kx, ky - -4 * -4 * x_4)
-        Dim p4 As New Point(-3 * 40 + kx, ky - -3 * -3 * x_4)
-        Dim p5 As New Point(-2 * 40 + kx, ky - -2 * -2 * x_4)
-        Dim p6 As New Point(-1 * 40 + kx, ky - -1 * -1 * x_4)
-        Dim p7 As New Point(0 * 40 + kx, ky - 0 * 0 * x_4)
-        Dim p8 As New Point(1 * 40 + kx, ky - 1 * 1 * x_4)
-        Dim p9 As New Point(2 * 40 + kx, ky - 2 * 2 * x_4)
-        Dim p10 As New Point(3 * 40 + kx, ky - 3 * 3 * x_4)
-        Dim p11 As New Point(4 * 40 + kx, ky - 4 * 4 * x_4)
-        Dim p12 As New Point(5 * 40 + kx, ky - 5 * 5 * x_4)
-        Dim p13 As New Point(6 * 40 + kx, ky - 6 * 6 * x_4)
+        Dim p1 As New Point(-6 * 40 + kx, ky - -6 * -6 * xk)
+        Dim p2 As New Point(-5 * 40 + kx, ky - -5 * -5 * xk)
+        Dim p3 As New Point(-4 * 40 + kx, ky - -4 * -4 * xk)
+        Dim p4 As New Point(-3 * 40 + kx, ky - -3 * -3 * xk)
+        Dim p5 As New Point(-2 * 40 + kx, ky - -2 * -2 * xk)
+        Dim p6 As New Point(-1 * 40 + kx, ky - -1 * -1 * xk)
+        Dim p7 As New Point(0 * 40 + kx, ky - 0 * 0 * xk)
+        Dim p8 As New Point(1 * 40 + kx, ky - 1 * 1 * xk)
+        Dim p9 As New Point(2 * 40 + kx, ky - 2 * 2 * xk)
+        Dim p10 As New Point(3 * 40 + kx, ky - 3 * 3 * xk)
+        Dim p11 As New Point(4 * 40 + kx, ky - 4 * 4 * xk)
+        Dim p12 As New Point(5 * 40 + kx, ky - 5 * 5 * xk)
+        Dim p13 As New Point(6 * 40 + kx, ky - 6 * 6 * xk)
         Dim pts() As Point = {p1, p2, p3, p4, p5, p6, p7, p8, p9, p10, p11, p12, p13}
         irob = Brushes.Black
         Call irokime()

@@ -17,10 +17,10 @@ Public Class Form29
     ''' origin at pixel (210, 330), 40 * a rounded to whole pixels.
     ''' </summary>
     Public Shared Function ten(a As Single) As Point()
-        Dim x_4 As Integer = CType(40 * a, Integer)
+        Dim xk As Integer = CType(40 * a, Integer)
         Dim pts(12) As Point
         For x = -6 To 6
-            pts(x + 6) = New Point(x * 40 + 210, 330 - x * x * x_4)
+            pts(x + 6) = New Point(x * 40 + 210, 330 - x * x * xk)
         Next
         Return pts
     End Function

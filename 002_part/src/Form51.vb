@@ -1105,8 +1105,8 @@ Public Class Form51
     End Sub
 
     Public Sub bunseikirikae()
-        ' uekai 2 is fraction entry and 3 is integer or decimal entry. The value 1 left by a new
-        ' problem also moves to 2.
+        ' uekai 2 is fraction entry and 3 is integer or decimal entry. The value 1 set at load
+        ' also moves to 2.
         uekai = uekai + 1
         If uekai > 3 Then
             uekai = 2
